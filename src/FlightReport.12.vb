@@ -687,6 +687,7 @@ Partial Public Class FlightReport
 
     Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
         Dim NewForm As ViewTimetable = New ViewTimetable
+        NewForm.Subscription = Subscription
         NewForm.Show()
     End Sub
 

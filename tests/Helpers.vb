@@ -1,0 +1,67 @@
+Imports System.Windows.Forms
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Each test runs on a copy of the shipped data folder in a new temporary working folder, and
+''' closes every message box that the program shows, keeping its caption and text.
+''' </summary>
+Public MustInherit Class FormTest
+    Implements IDisposable
+
+    Protected ReadOnly Work As String
+    Protected ReadOnly Shown As New List(Of String)
+    Private ReadOnly Closer As New Timer With {.Interval = 100}
+
+    Protected Sub New()
+        Dim Root As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until IO.Directory.Exists(IO.Path.Combine(Root, "My Documents"))
+            Root = IO.Path.GetDirectoryName(Root.TrimEnd("/"c))
+        Loop
+        Work = IO.Path.Combine(IO.Path.GetTempPath(), "rosterlog-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Work)
+        Process.Start("cp", "-a """ & IO.Path.Combine(Root, "My Documents") & """ """ & Work & """").WaitForExit()
+        Environment.CurrentDirectory = Work
+        AddHandler Closer.Tick, AddressOf CloseMessageBoxes
+        Closer.Start()
+    End Sub
+
+    Private Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each Open As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Open.GetType().Name = "MessageBoxForm" Then
+                Shown.Add(Open.Text & ": " & MessageText(Open))
+                Open.Close()
+            End If
+        Next
+    End Sub
+
+    Private Shared Function MessageText(ByVal Box As Form) As String
+        Return CStr(Box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Box))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Closer.Stop()
+        For Each Open As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            Open.Dispose()
+        Next
+        Environment.CurrentDirectory = IO.Path.GetTempPath()
+        IO.Directory.Delete(Work, True)
+    End Sub
+
+    ''' <summary>Reads a private field of a form.</summary>
+    Protected Shared Function Field(ByVal Target As Object, ByVal Name As String) As Object
+        Return Target.GetType().GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(Target)
+    End Function
+
+    ''' <summary>Calls a private method of a form.</summary>
+    Protected Shared Function Run(ByVal Target As Object, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
+        Return Target.GetType().GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Target, Args)
+    End Function
+
+    ''' <summary>The main form as the program starts it, the trial notice closed.</summary>
+    Protected Function StartProgram() As FlightReport
+        Dim Main As New FlightReport()
+        Main.Show()
+        Application.DoEvents()
+        Return Main
+    End Function
+End Class
