@@ -51,6 +51,8 @@ Partial Public Class FlightReport
             MessageBox.Show(CompanyCode & FltNo & " is not saved in the timetable." & vbCrLf & vbCrLf & "Either enter the flight information directly into the boxes," & vbCrLf & "or use the Edit Timetable function to create the flight.", "RosterLog - " & CompanyCode & FltNo & " Not Found")
             STDTime = CStr(Date.MinValue)
             STATime = CStr(Date.MinValue)
+            DepPort = ""
+            DesPort = ""
             Exit Function
         End Try
         ' File layout: field 1 is the departure port and field 2 the destination. Then come ten

@@ -122,6 +122,7 @@ Partial Public Class FlightReport
         Dim DutyToday1 As Date = DutyToday.Text
         Dim DutyToday2 As Single = Hour(DutyToday1) + Minute(DutyToday1) / 60
         Dim FlyToday1 As Date = FlyToday.Text
+        Dim Duty2day, Fly2day As String
         Dim FlyToday2 As Single = Hour(FlyToday1) + Minute(FlyToday1) / 60
 
         Dim DayCounter As Integer = 1
@@ -133,7 +134,7 @@ Partial Public Class FlightReport
             Dim TempDate As Date = RptDate.Text
             ' Day files are named from the report date minus DayCounter days, using the pattern
             ' "yy MM dd" and the .rld extension.
-            Dim FileExists As Boolean = File.Exists("My Documents\RosterLog\Logbook\" & Format(TempDate.AddDays(DayCounter * -1), "yy MM dd") & ".rld")
+            Dim FileExists As Boolean = File.Exists(Replace("My Documents\RosterLog\Logbook\" & Format(TempDate.AddDays(DayCounter * -1), "yy MM dd") & ".rld", "\", "/"))
             ' A day with no log file counts as zero hours, so gaps in the logbook don't stop the
             ' sum.
             If FileExists = True Then

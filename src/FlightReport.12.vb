@@ -642,7 +642,7 @@ Partial Public Class FlightReport
         ' The saved day is a file in the LogBook folder named from the date as two-digit year,
         ' month and day separated by spaces. CDate parses the date text using the device's culture
         ' settings, and text it cannot parse throws.
-        SaveDayExists = File.Exists(Path + "LogBook\" + Format(CDate(RptDate.Text), "yy MM dd") + ".rld")
+        SaveDayExists = File.Exists(Replace(Path + "LogBook\" + Format(CDate(RptDate.Text), "yy MM dd") + ".rld", "\", "/"))
 
         If SaveDayExists = True Then
 
@@ -653,7 +653,9 @@ Partial Public Class FlightReport
 
                 ' The form is blanked before the file is removed.
                 GoBlank()
-                File.Delete(Path + "LogBook\" + DayFileName + ".rld")
+                GoBlankSector()
+                DisplayFlightReport()
+                File.Delete(Replace(Path + "LogBook\" + DayFileName + ".rld", "\", "/"))
 
             End If
 

@@ -264,6 +264,7 @@ Partial Public Class FlightReport
         SATD.Text = Sec1ATD
         SATA.Text = Sec1ATA
         SFltTime.Text = Sec1FltTime
+        SNight.Text = Sec1Night
         SType.Text = Sec1Type
 
         If SType.Text <> "" Then

@@ -280,7 +280,7 @@ Partial Public Class FlightReport
 
                     ResStringA = Format(CDate(RptDate.Text).AddDays(DayCounter), "yy MM dd")
 
-                    If System.IO.File.Exists("My Documents\RosterLog\LogBook\" & ResStringA & ".rld") = True Then
+                    If System.IO.File.Exists(Replace("My Documents\RosterLog\LogBook\" & ResStringA & ".rld", "\", "/")) = True Then
                         j = 1
                         Try
                             inFile19 = New System.IO.StreamReader("My Documents\RosterLog\Logbook\" & ResStringA & ".rld")
@@ -291,8 +291,8 @@ Partial Public Class FlightReport
                                 ' The records are comma-separated, with fields wrapped in '"' (34)
                                 ' or '#' (35), and those characters are dropped. Each field runs
                                 ' to the next comma (44), so a field cannot contain a comma.
-                                ' Stringy is 1-based, and "j <> 27" loads fields 1–26.
-                                Do While j <> 27
+                                ' Stringy is 1-based, and "j <> 28" loads fields 1–27.
+                                Do While j <> 28
                                     If inFile19.Peek = 34 Or inFile19.Peek = 35 Then
                                         OneInteg = inFile19.Read
                                     End If
@@ -1353,6 +1353,7 @@ Partial Public Class FlightReport
             ' second sector. Which one applies depends on when the call-out came.
             If Sec1Dty = "StbyM" And Sec2Dty <> "" And Sec2Dty <> "Private" Then
                 'home standby followed by a duty
+                GMTReportTime = ReportGMT
                 BSTSpan = New TimeSpan(Hour(GMTBST), 0, 0)
                 ReportWork = ReportGMT.Add(BSTSpan)
                 LocalSpan = New TimeSpan(Hour(LHBST), 0, 0)
@@ -2056,7 +2057,7 @@ Partial Public Class FlightReport
 
             SchArrival = CDate(StandbyArrTime)
             DegradeHours = Hour(StandbyDiv) + Minute(StandbyDiv) / 60
-            SchOffDutyBase = DateAdd(DateInterval.Hour, DegradeHours, SchArrival)
+            SchOffDutyBase = SchArrival.AddHours(DegradeHours)
             BSTHours = Hour(GMTBST)
             RosOffDutyTime = DateAdd(DateInterval.Hour, BSTHours, SchOffDutyBase)
             ' A standby-only day whose rostered off duty falls at 22:00 or later gets half the
@@ -2122,7 +2123,7 @@ Partial Public Class FlightReport
             j = 1
             ' Next day's record: field 3 is its report time or duty word. Fields 1 and 2 are kept
             ' in Duty2day and Fly2day.
-            NextExists = System.IO.File.Exists("My Documents\RosterLog\LogBook\" & Format(NextDay, "yy MM dd") & ".rld")
+            NextExists = System.IO.File.Exists(Replace("My Documents\RosterLog\LogBook\" & Format(NextDay, "yy MM dd") & ".rld", "\", "/"))
             If NextExists Then
                 Try
                     inFile3 = New System.IO.StreamReader("My Documents\RosterLog\LogBook\" & Format(NextDay, "yy MM dd") & ".rld")
@@ -2164,7 +2165,7 @@ Partial Public Class FlightReport
             End If
 
             ' These words mean the next day has no report, so there is no rest to check.
-            If NextDuty = "Off" Or NextDuty = "Leave" Or NextDuty = "Sick" Or NextDuty = "CDR" Or NextDuty = "Reserve" Or NextDuty = "LO" Or NextDuty = "DFOD" Or NextDuty = "DODR" Or NextDuty = "Previous" Then
+            If NextDuty = "Off" Or NextDuty = "Leave" Or NextDuty = "Sick" Or NextDuty = "CDR" Or NextDuty = "Reserve" Or NextDuty = "LO" Or NextDuty = "DFOD" Or NextDuty = "DODR" Or NextDuty = "Previous" Or NextDuty = "History" Then
                 NextAc.Text = NextDuty
                 NextAc.ForeColor = Color.Blue
                 NextActlbl.ForeColor = Color.Blue
@@ -2667,7 +2668,7 @@ Partial Public Class FlightReport
                 NoHours1.Text = CStr(PrevDutyChk)
 
                 SectorPay = CStr(SectorRate * PrevDutyChk)
-                RateValue1.Text = Format(SectorPay, "£0.00")
+                RateValue1.Text = Format(CDbl(SectorPay), "£0.00")
                 ' Company 1 splits sector pay 30% non-taxable and 70% taxable, the reverse of the
                 ' hourly scheme's proportions.
                 NonTax681.Text = Format(CDbl(SectorPay) * 0.3, "£0.00")
@@ -2704,7 +2705,7 @@ Partial Public Class FlightReport
             While ScanDays <> 28
                 j = 1
                 Try
-                    If System.IO.File.Exists("My Documents\RosterLog\LogBook\" & Format(CDate(RptDate.Text).AddDays(ScanDays), "yy MM dd") & ".rld") = True Then
+                    If System.IO.File.Exists(Replace("My Documents\RosterLog\LogBook\" & Format(CDate(RptDate.Text).AddDays(ScanDays), "yy MM dd") & ".rld", "\", "/")) = True Then
                         inFile3 = New System.IO.StreamReader("My Documents\RosterLog\LogBook\" & Format(CDate(RptDate.Text).AddDays(ScanDays), "yy MM dd") & ".rld")
                         Array.Clear(Stringy, 1, 4)
                         Try
@@ -2830,7 +2831,7 @@ Partial Public Class FlightReport
 
                 SchArrival = CDate(StandbyArrTime)
                 DegradeHours = Hour(StandbyDiv) + Minute(StandbyDiv) / 60
-                SchOffDutyBase = DateAdd(DateInterval.Hour, DegradeHours, SchArrival)
+                SchOffDutyBase = SchArrival.AddHours(DegradeHours)
                 BSTHours = Hour(GMTBST)
                 RosOffDutyTime = DateAdd(DateInterval.Hour, BSTHours, SchOffDutyBase)
                 RosOffDuty.Text = Format(RosOffDutyTime, "t")
@@ -3107,7 +3108,7 @@ Partial Public Class FlightReport
         PrevDis = Format(CDate(RptDate.Text), "yy MM dd")
         ' The " Prev.rld" file holds one quoted field listing earlier saves of this day. Only '"'
         ' is skipped here.
-        PreviousExists = System.IO.File.Exists("My Documents\RosterLog\LogBook\" & PrevDis & " Prev.rld")
+        PreviousExists = System.IO.File.Exists(Replace("My Documents\RosterLog\LogBook\" & PrevDis & " Prev.rld", "\", "/"))
         If PreviousExists = True Then
             inFilePrev = New System.IO.StreamReader("My Documents\RosterLog\Logbook\" & PrevDis & " Prev.rld")
             If inFilePrev.Peek = 34 Then

@@ -14,6 +14,7 @@ Partial Public Class FlightReport
         SATD.Text = ""
         SATA.Text = ""
         SFltTime.Text = ""
+        SNight.Text = ""
         SReg.Items.Clear()
         SCrew.Text = ""
         Autoland.Checked = False

@@ -88,7 +88,7 @@ Partial Public Class FlightReport
         While Loopy <> -14
             Dim masterloop As Integer
             masterloop = 1
-            If System.IO.File.Exists(Path & "LogBook\" & Format(CDate(RptDate.Text).AddDays(Loopy), "yy MM dd") & ".rld") Then
+            If System.IO.File.Exists(Replace(Path & "LogBook\" & Format(CDate(RptDate.Text).AddDays(Loopy), "yy MM dd") & ".rld", "\", "/")) Then
                 Try
                     Dim File2 As New System.IO.StreamReader("My Documents\RosterLog\LogBook\" & Format(CDate(RptDate.Text).AddDays(Loopy), "yy MM dd") & ".rld")
                     Array.Clear(Stringy, 1, 25)
@@ -132,7 +132,7 @@ Partial Public Class FlightReport
             End If
 
             ' Days off, leave, sickness and similar codes are skipped.
-            If DutyPrECedingDuty = "Off" Or DutyPrECedingDuty = "Leave" Or DutyPrECedingDuty = "Sick" Or DutyPrECedingDuty = "CDR" Or DutyPrECedingDuty = "LO" Or DutyPrECedingDuty = "DFOD" Or DutyPrECedingDuty = "DODR" Or DutyPrECedingDuty = "Previous" Then
+            If DutyPrECedingDuty = "Off" Or DutyPrECedingDuty = "Leave" Or DutyPrECedingDuty = "Sick" Or DutyPrECedingDuty = "CDR" Or DutyPrECedingDuty = "LO" Or DutyPrECedingDuty = "DFOD" Or DutyPrECedingDuty = "DODR" Or DutyPrECedingDuty = "Previous" Or DutyPrECedingDuty = "History" Then
                 Loopy = Loopy - 1
             Else
                 Exit While

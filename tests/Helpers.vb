@@ -10,6 +10,8 @@ Public MustInherit Class FormTest
 
     Protected ReadOnly Work As String
     Protected ReadOnly Shown As New List(Of String)
+    ''' <summary>The button each message box is closed with.</summary>
+    Protected Reply As DialogResult = DialogResult.OK
     Private ReadOnly Closer As New Timer With {.Interval = 100}
 
     Protected Sub New()
@@ -29,7 +31,7 @@ Public MustInherit Class FormTest
         For Each Open As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Open.GetType().Name = "MessageBoxForm" Then
                 Shown.Add(Open.Text & ": " & MessageText(Open))
-                Open.Close()
+                Open.DialogResult = Reply
             End If
         Next
     End Sub
@@ -52,6 +54,11 @@ Public MustInherit Class FormTest
         Return Target.GetType().GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(Target)
     End Function
 
+    ''' <summary>Sets a private field of a form.</summary>
+    Protected Shared Sub SetField(ByVal Target As Object, ByVal Name As String, ByVal Value As Object)
+        Target.GetType().GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Target, Value)
+    End Sub
+
     ''' <summary>Calls a private method of a form.</summary>
     Protected Shared Function Run(ByVal Target As Object, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
         Return Target.GetType().GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(Target, Args)
@@ -63,5 +70,25 @@ Public MustInherit Class FormTest
         Main.Show()
         Application.DoEvents()
         Return Main
+    End Function
+
+    ''' <summary>
+    ''' Logs sector 1 of a day as a user does: the day is chosen, the flight number is typed on the
+    ''' Sectors tab, the actual times are set and the Flt Rpt tab is chosen again, which calculates
+    ''' and saves the day.
+    ''' </summary>
+    Protected Shared Sub LogDay(ByVal Main As FlightReport, ByVal Day As Date, ByVal FltNo As String, ByVal ATD As String, ByVal ATA As String)
+        Main.RptDate.Text = Format(Day, "ddd dd MMM yy")
+        Main.TabControl1.SelectedIndex = 1
+        Main.SFltNo.Text = FltNo
+        Run(Main, "SFltNo_lostfocus", Main, EventArgs.Empty)
+        Main.SATD.Text = ATD
+        Main.SATA.Text = ATA
+        Main.TabControl1.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>The path of a saved day's file in the working copy.</summary>
+    Protected Shared Function DayFile(ByVal Day As Date) As String
+        Return "My Documents/RosterLog/Logbook/" & Format(Day, "yy MM dd") & ".rld"
     End Function
 End Class
