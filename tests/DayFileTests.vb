@@ -39,8 +39,7 @@ Public Class DayFileTests
         Main.RptDate.Text = "Tue 08 Dec 26"
         Main.TabControl1.SelectedIndex = 2
         Main.TabControl1.SelectedIndex = 0
-        Main.BackDaybtn.PerformClick()
-        Main.ForwardDaybtn.PerformClick()
+        Reload(Main)
         Main.DaysDutycmbo.Text = "Lay Over"
         Main.TabControl1.SelectedIndex = 2
         Main.TabControl1.SelectedIndex = 0

@@ -80,11 +80,22 @@ Public MustInherit Class FormTest
     Protected Shared Sub LogDay(ByVal Main As FlightReport, ByVal Day As Date, ByVal FltNo As String, ByVal ATD As String, ByVal ATA As String)
         Main.RptDate.Text = Format(Day, "ddd dd MMM yy")
         Main.TabControl1.SelectedIndex = 1
+        EnterSector(Main, FltNo, ATD, ATA)
+        Main.TabControl1.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>Types a flight number into the shown sector, leaves the box and sets the actual times.</summary>
+    Protected Shared Sub EnterSector(ByVal Main As FlightReport, ByVal FltNo As String, ByVal ATD As String, ByVal ATA As String)
         Main.SFltNo.Text = FltNo
         Run(Main, "SFltNo_lostfocus", Main, EventArgs.Empty)
         Main.SATD.Text = ATD
         Main.SATA.Text = ATA
-        Main.TabControl1.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>Shows the day before and the day after, then this day again: the day is read back from its file.</summary>
+    Protected Shared Sub Reload(ByVal Main As FlightReport)
+        Main.BackDaybtn.PerformClick()
+        Main.ForwardDaybtn.PerformClick()
     End Sub
 
     ''' <summary>The path of a saved day's file in the working copy.</summary>
