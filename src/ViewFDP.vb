@@ -6,8 +6,7 @@
 Public Class ViewFDP
 
     ''' <summary>
-    ''' GMTBST is the number of hours, 0 or 1, added to the GMT report time before the FDP band is
-    ''' picked.
+    ''' GMTBST is the number of hours, 0 or 1, that GMT > Local shows when the form opens.
     ''' </summary>
     Private GMTBST As Double
 
@@ -365,16 +364,25 @@ Public Class ViewFDP
 
         End Try
 
+        ' Off duty defaults as the arrival buttons set it, last arrival plus 30 minutes.
+        Try
+            Dim dateroster As Date = OffDuty.Text
+
+        Catch ex As Exception
+            OffDuty.Text = Format(CDate(LastArrivalTime.Text).AddMinutes(30), "t")
+
+        End Try
+
         Dim sects As Integer
         sects = NumberOfSectors.Text
         Dim tempstarttime As Date
 
         tempstarttime = LocalReportTime.Text
-        ' The GMT report time is shifted by GMTBST before it is banded, so 05:30 with GMTBST 1
-        ' becomes 06:30 and falls in the 06:00 band. Past midnight the date part moves to the next
+        ' The GMT report time is shifted by the GMT > Local hours before it is banded, so 05:30 with
+        ' 1 becomes 06:30 and falls in the 06:00 band. Past midnight the date part moves to the next
         ' day, so the time sorts after every band limit and lands in the Else band, whose values
         ' match the before-06:00 band.
-        tempstarttime = tempstarttime.AddHours(GMTBST)
+        tempstarttime = tempstarttime.AddHours(GMTLocal.Text)
         ' Bands run before 06:00, 06:00 to 07:59, 08:00 to 12:59, 13:00 to 17:59, 18:00 to 21:59,
         ' and 22:00 onward. Each limit is a duration stored as a time of day.
         If tempstarttime < CDate("06:00") Then
@@ -477,8 +485,8 @@ Public Class ViewFDP
         Dim datetosend As Date = Now
         Dim convertedUniversalTime As Date = tzone.ToLocalTime(datetosend)
 
-        ' GMTBST is fixed once, when the form loads. It comes from whether the device's zone is in
-        ' daylight saving at that moment, not on the report date.
+        ' GMTBST, the starting GMT > Local, is fixed once, when the form loads. It comes from
+        ' whether the device's zone is in daylight saving at that moment, not on the report date.
         If tzone.IsDaylightSavingTime(convertedUniversalTime) = False Then
             GMTBST = 0
         Else
