@@ -50,13 +50,7 @@ Public Class CalcFaultTests
         Array.Copy(Route, 0, Fields, 16, 12)
         IO.File.WriteAllText(DayFile(#12/7/2026#), """" & String.Join(""",""", Fields.Skip(1)) & """,")
         LogDay(Main, #12/9/2026#, "201", "13:30", "14:40")
-        Main.RptDate.Text = "Tue 08 Dec 26"
-        Main.TabControl1.SelectedIndex = 2
-        Main.TabControl1.SelectedIndex = 0
-        Reload(Main)
-        Main.DaysDutycmbo.Text = "Lay Over"
-        Main.TabControl1.SelectedIndex = 2
-        Main.TabControl1.SelectedIndex = 0
+        ChooseDayWord(Main, "Tue 08 Dec 26", "Lay Over")
         Assert.Equal("£2.50", Main.RateValue1.Text)
     End Sub
 

@@ -35,14 +35,7 @@ Public Class DayFileTests
     Public Sub ALayOverDayBetweenSavedDaysGetsItsAllowance()
         LogDay(Main, #12/7/2026#, "123", "07:00", "08:20")
         LogDay(Main, #12/9/2026#, "124", "09:00", "10:20")
-        ' A day never saved is always saved as Off, so the day is saved once and shown again.
-        Main.RptDate.Text = "Tue 08 Dec 26"
-        Main.TabControl1.SelectedIndex = 2
-        Main.TabControl1.SelectedIndex = 0
-        Reload(Main)
-        Main.DaysDutycmbo.Text = "Lay Over"
-        Main.TabControl1.SelectedIndex = 2
-        Main.TabControl1.SelectedIndex = 0
+        ChooseDayWord(Main, "Tue 08 Dec 26", "Lay Over")
         Assert.Equal("LO", Main.RptTime.Text)
         Assert.Equal("£1.50", Main.RateValue1.Text)
         Assert.Equal("£36.00", Main.Value1.Text)

@@ -98,6 +98,20 @@ Public MustInherit Class FormTest
         Main.ForwardDaybtn.PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' Chooses a word for a day in the duty combo as a user does. A day never saved is always saved
+    ''' as Off, so the day is saved once and shown again first.
+    ''' </summary>
+    Protected Shared Sub ChooseDayWord(ByVal Main As FlightReport, ByVal Day As String, ByVal Word As String)
+        Main.RptDate.Text = Day
+        Main.TabControl1.SelectedIndex = 2
+        Main.TabControl1.SelectedIndex = 0
+        Reload(Main)
+        Main.DaysDutycmbo.Text = Word
+        Main.TabControl1.SelectedIndex = 2
+        Main.TabControl1.SelectedIndex = 0
+    End Sub
+
     ''' <summary>The path of a saved day's file in the working copy.</summary>
     Protected Shared Function DayFile(ByVal Day As Date) As String
         Return "My Documents/RosterLog/Logbook/" & Format(Day, "yy MM dd") & ".rld"

@@ -124,14 +124,8 @@ Public Class MainFormTests
     <Fact>
     Public Sub ADayOffWordIsSavedAndShown()
         SetField(Main, "DenySave", 0)
-        ' A flight in sector 1 marks the day as worked, and a day never saved is saved as Off.
-        Main.RptDate.Text = "Mon 07 Dec 26"
-        Main.TabControl1.SelectedIndex = 2
-        Main.TabControl1.SelectedIndex = 0
-        Reload(Main)
-        Main.DaysDutycmbo.Text = "Leave"
-        Main.TabControl1.SelectedIndex = 2
-        Main.TabControl1.SelectedIndex = 0
+        ' A flight in sector 1 marks the day as worked, so the word is chosen on a day with none.
+        ChooseDayWord(Main, "Mon 07 Dec 26", "Leave")
         Reload(Main)
         Assert.Equal({"Leave", "Leave", ""}, {Main.DaysDutycmbo.Text, Main.RptTime.Text, Main.S1FltNolbl.Text})
         Assert.StartsWith("""00:00"",""00:00"",""Leave"",", IO.File.ReadAllText(DayFile(#12/7/2026#)))
