@@ -319,7 +319,7 @@ Partial Public Class FlightReport
                             End Try
                             inFile19.Close()
                         Catch ex1 As Exception
-                            MessageBox.Show("Unable to locate the LO file for " & Format(ResStringA, "dd MMM yy"), "Pocket RosterLog File Error")
+                            MessageBox.Show("Unable to locate the LO file for " & Format(CDate(RptDate.Text).AddDays(DayCounter), "dd MMM yy"), "Pocket RosterLog File Error")
                             GoTo NoDuty
                         End Try
 
@@ -397,7 +397,7 @@ Partial Public Class FlightReport
                         End Try
                         inFile20.Close()
                     Catch ex1 As Exception
-                        MessageBox.Show("Unable to locate the LO file for " & Format(ResStringA, "dd MMM yy"), "Pocket RosterLog File Error")
+                        MessageBox.Show("Unable to locate the LO file for " & Format(CDate(RptDate.Text).AddDays(1), "dd MMM yy"), "Pocket RosterLog File Error")
                         GoTo NoDuty
                     End Try
 

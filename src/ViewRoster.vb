@@ -7,6 +7,8 @@ Public Class ViewRoster
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
+        'Mono takes the empty menu's height off the client area once shown (ControlBox is set before Menu)
+        Me.ClientSize = Me.ClientSize
 
     End Sub
 

@@ -55,6 +55,14 @@ Public Class CalcFaultTests
     End Sub
 
     <Fact>
+    Public Sub ALayOverBeforeADayNotSavedNamesThatDay()
+        Start()
+        LogDay(Main, #12/7/2026#, "123", "07:00", "08:20")
+        ChooseDayWord(Main, "Tue 08 Dec 26", "Lay Over")
+        Assert.Contains("Pocket RosterLog File Error: Unable to locate the LO file for 09 Dec 26", Shown)
+    End Sub
+
+    <Fact>
     Public Sub DaysAroundAHistoryDayCalculate()
         Start()
         SaveHistoryDay(#12/8/2026#)

@@ -73,6 +73,15 @@ Public Class ViewFormTests
     End Sub
 
     <Fact>
+    Public Sub TheRosterAndTheFdpCalculatorShowTheirLastLineWhole()
+        Dim Roster As ViewRoster = Opened(Of ViewRoster)(Main.MenuItem14)
+        Dim SundaysDuty As Control = Roster.Panel1.Controls(19)
+        Assert.True(Roster.ClientRectangle.Contains(Roster.RectangleToClient(Roster.Panel1.RectangleToScreen(SundaysDuty.Bounds))))
+        Dim FDP As ViewFDP = Opened(Of ViewFDP)(Main.MenuItem6)
+        Assert.True(FDP.ClientRectangle.Contains(FDP.Calculatebtn.Bounds))
+    End Sub
+
+    <Fact>
     Public Sub TheAirportBriefShowsAnAirportAndItsAlternatesAndVolmets()
         Dim View As ViewAirports = Opened(Of ViewAirports)(Main.MenuItem5)
         View.Airport.Text = "LHR"
