@@ -67,12 +67,21 @@ Partial Public Class EditAirports
             Exit Function
         End Try
 
+        ' The loader splits fields on commas, so a comma in any text would shift every later field.
+        If InStr(ATISDep.Text & ATISArr.Text & Alt1.Text & Alt2.Text & Alt3.Text & Alt4.Text & RW1.Text & RW1Length.Text & _
+                RW2.Text & RW2Length.Text & RW3.Text & RW3Length.Text & Volmet1cmbo.Text & Volmet2cmbo.Text & Volmet3cmbo.Text & _
+                Volmet4cmbo.Text & Volmet5cmbo.Text & Volmet6cmbo.Text & Volmet7cmbo.Text & Volmet8cmbo.Text & _
+                AirportNotesTxt.Text & FourCode.Text & AprtName.Text, ",") > 0 Then
+            MessageBox.Show("Please remove any commas" & vbNewLine & "from the airport's details.", "RosterLog - Input Error")
+            Exit Function
+        End If
+
         ' The file is named from the 3-letter code and replaces any existing file of that name.
         SW = New System.IO.StreamWriter("My Documents\RosterLog\Airports\" & Airport.Text & ".rlt")
         ' Field order here must match the Stringy indices in LoadAirport. The fields are:
         ' allowance class unquoted, then 30 quoted texts, then the Behind flag wrapped in # signs,
         ' each followed by a comma. The loader splits on commas and drops every quote and #
-        ' character, so field text must not contain any of these.
+        ' character, so field text must not contain any of these; a comma is refused above.
         SW.WriteLine(CStr(DomInt) & "," & Chr(34) & UKTimeAdd.Text & Chr(34) & _
                  "," & Chr(34) & RptFly.Text & Chr(34) & "," & Chr(34) & RptPax.Text & Chr(34) & "," _
                 & Chr(34) & RptOther.Text & Chr(34) & "," & Chr(34) & ODFly.Text & Chr(34) & "," _
@@ -195,6 +204,7 @@ Partial Public Class EditAirports
                     i = i + 1
                 Loop
             Catch ex As ArgumentException
+                String1 = ""
                 MessageBox.Show("Partial File Load Error. " & vbNewLine & vbNewLine & _
                     "Enter the Airport Full Name and tap Save.", "Pocket RosterLog Error")
             End Try
@@ -276,7 +286,7 @@ Partial Public Class EditAirports
     Private Sub TimeZoneLess1btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeZoneLess1btn.Click
         ' The offset never goes below 00:00. Direction is held only by the Behind box;
         ' AheadUKRadio is never saved.
-        If UKTimeAdd.Text = "00:00" Or UKTimeAdd.Text = "" Then
+        If UKTimeAdd.Text < "01:00" Then
             UKTimeAdd.Text = "00:00"
         Else
             UKTimeAdd.Text = Format(CDate(UKTimeAdd.Text).AddHours(-1), "t")

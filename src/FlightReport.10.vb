@@ -45,6 +45,7 @@ Partial Public Class FlightReport
                     Counter += 1
                 Loop
             Catch ex As Exception
+                String1 = ""
             End Try
             Reader.Close()
         Catch ex As Exception

@@ -144,8 +144,8 @@ Partial Public Class FlightReport
                     ' day's fields. Cleared slots hold Nothing, which VB's = treats as equal to
                     ' "", so the empty checks below fall back to 00:00.
                     Array.Clear(Stringy, 1, 4)
-                    ' Any read error lands in the empty Catch, keeping whatever fields were
-                    ' already stored for that day.
+                    ' Any read error lands in the Catch, keeping whatever fields were already
+                    ' stored for that day and dropping the unfinished one.
                     Try
                         ' Reads the first two comma-ended fields of the file. Character 34 is the
                         ' double quote, dropped wherever it appears, and 44 is the comma that ends
@@ -170,6 +170,7 @@ Partial Public Class FlightReport
                             STLNumTotDay = STLNumTotDay + 1
                         Loop
                     Catch e As Exception
+                        String1 = ""
                     End Try
                     FXptDate1.Close()
 
@@ -348,8 +349,8 @@ Partial Public Class FlightReport
         ' An empty ATD starts from the scheduled departure instead of being moved.
         If SATD.Text = "" Then
             SATD.Text = SSTD.Text
-        ElseIf SATD.Text = "00:00" Then
-            SATD.Text = "23:55"
+        ElseIf SATD.Text < "00:05" Then
+            SATD.Text = Format(CDate(SATD.Text).AddMinutes(1435), "t")
         Else
             Dim DateHolder As Date = SATD.Text
             SATD.Text = Format(DateHolder.AddMinutes(-5), "t")
@@ -413,8 +414,8 @@ Partial Public Class FlightReport
 
         If SATA.Text = "" Then
             SATA.Text = SSTA.Text
-        ElseIf SATA.Text = "00:00" Then
-            SATA.Text = "23:55"
+        ElseIf SATA.Text < "00:05" Then
+            SATA.Text = Format(CDate(SATA.Text).AddMinutes(1435), "t")
         Else
             Dim DateHolder As Date = SATA.Text
             SATA.Text = Format(DateHolder.AddMinutes(-5), "t")

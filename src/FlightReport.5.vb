@@ -308,6 +308,7 @@ Partial Public Class FlightReport
                     FieldNo = FieldNo + 1
                 End While
             Catch ex As Exception
+                String1 = ""
             End Try
             st9.Close()
         Catch ex As Exception
@@ -319,14 +320,12 @@ Partial Public Class FlightReport
         MiFleet = Stringy(3)
         Rank = Stringy(4)
         DefaultDuty = Stringy(9)
-        ' Fields 10, 11, 14 and 15 go through CDate outside any Try, so each must hold a parseable
-        ' time or the exception leaves Load.
+        ' Fields 10 and 11 go through CDate outside any Try, so each must hold a parseable time
+        ' or the exception leaves Load.
         MiMinRestBase = CDate(Stringy(10))
         MiMinRestAway = CDate(Stringy(11))
         MinTR = Stringy(12)
         MaxTR = Stringy(13)
-        MaxRestBase = CDate(Stringy(14))
-        MaxRestAway = CDate(Stringy(15))
         MinTR319 = Stringy(16)
         MaxTR319 = Stringy(17)
         MinTR320 = Stringy(18)
@@ -337,13 +336,14 @@ Partial Public Class FlightReport
         MaxTR330 = Stringy(23)
         MinTR737 = Stringy(24)
         MaxTR737 = Stringy(25)
-        ' Only MinTR and MaxTR can fail here, since MaxRestBase is already a Date. If either
-        ' fails, every turnaround limit and both maximum rests are replaced together, even valid
-        ' per-type values. The minimum rests are not reset.
+        ' If MinTR, MaxTR or either maximum rest (fields 14 and 15) fails, every turnaround limit
+        ' and both maximum rests are replaced together, even valid per-type values. The minimum
+        ' rests are not reset.
         Try
             BlahDate = CDate(MinTR)
             BlahDate = CDate(MaxTR)
-            BlahDate = MaxRestBase
+            MaxRestBase = CDate(Stringy(14))
+            MaxRestAway = CDate(Stringy(15))
         Catch ex As Exception
             MinTR = "0:45"
             MaxTR = "1:00"
@@ -387,6 +387,7 @@ Partial Public Class FlightReport
                     FieldNo = FieldNo + 1
                 End While
             Catch ex As Exception
+                String1 = ""
             End Try
             sp9.Close()
         Catch ex As Exception
@@ -441,8 +442,12 @@ Partial Public Class FlightReport
         SType.Items.Clear()
         Dim InfileStream As System.IO.StreamReader
         Dim SBase As String
-        ' Not wrapped in Try, so a missing aircraft file raises out of Load.
-        InfileStream = File.OpenText("My Documents\RosterLog\Aircraft\Aircraft.rla")
+        Try
+            InfileStream = File.OpenText("My Documents\RosterLog\Aircraft\Aircraft.rla")
+        Catch ex As Exception
+            MessageBox.Show("A problem was encountered finding Aircraft.rla.", "Pocket RosterLog File Error")
+            Return
+        End Try
         SBase = InfileStream.ReadLine()
         ' ReadLine returns Nothing at end of file, and Nothing equals "" in a VB string compare.
         ' The loop therefore stops at end of file or at the first blank line, and later lines are
@@ -476,6 +481,7 @@ Partial Public Class FlightReport
                     FieldNo = FieldNo + 1
                 End While
             Catch ex As Exception
+                String1 = ""
             End Try
             sr5.Close()
             AirportVersion = Stringy(1)
@@ -505,6 +511,7 @@ Partial Public Class FlightReport
                     FieldNo = FieldNo + 1
                 End While
             Catch ex As Exception
+                String1 = ""
             End Try
             st5.Close()
             TimetableVersion = Stringy(1)

@@ -61,6 +61,7 @@ Partial Public Class FlightReport
                 Loop
 
             Catch ex As Exception
+                String1 = ""
             End Try
             Daybook.Close()
 

@@ -275,8 +275,8 @@ Partial Public Class FlightReport
                 Dim inFile20 As System.IO.StreamReader
                 DayCounter = -1
                 ' Walks back a day at a time from the day before, skipping missing files, until a
-                ' record's field 3 is not "LO". A DFOD day skips this walk.
-                Do While DaysDuty = "LO"
+                ' record's field 3 is not "LO", over at most 27 days. A DFOD day skips this walk.
+                Do While DaysDuty = "LO" And DayCounter > -28
 
                     ResStringA = Format(CDate(RptDate.Text).AddDays(DayCounter), "yy MM dd")
 
@@ -315,7 +315,7 @@ Partial Public Class FlightReport
                                     j = j + 1
                                 Loop
                             Catch ex1 As Exception
-                                'do nothing
+                                String1 = ""
                             End Try
                             inFile19.Close()
                         Catch ex1 As Exception
@@ -337,13 +337,14 @@ Partial Public Class FlightReport
                 Loop
 
                 ' The layover station is the last non-empty of the sector destination fields from
-                ' the day that was found.
+                ' the day that was found, or none.
                 If LayOver6 = "" Then
                     If LayOver5 = "" Then
                         If LayOver4 = "" Then
                             If LayOver3 = "" Then
                                 If LayOver2 = "" Then
                                     If LayOver1 = "" Then
+                                        LayOverHere = ""
                                     Else
                                         LayOverHere = LayOver1
                                     End If
@@ -393,10 +394,10 @@ Partial Public Class FlightReport
                                 j = j + 1
                             Loop
                         Catch ex1 As Exception
-                            'do nothing
+                            String1 = ""
                         End Try
                         inFile20.Close()
-                    Catch ex1 As Exception
+                    Catch ex1 As Exception When Not TypeOf ex1 Is System.IO.FileNotFoundException
                         MessageBox.Show("Unable to locate the LO file for " & Format(CDate(RptDate.Text).AddDays(1), "dd MMM yy"), "Pocket RosterLog File Error")
                         GoTo NoDuty
                     End Try
@@ -735,6 +736,7 @@ Partial Public Class FlightReport
                         j = j + 1
                     Loop
                 Catch ex1 As System.ArgumentException
+                    String1 = ""
                     MessageBox.Show("Partial File Load Error. The departure airport file is in an old format." & vbCrLf & "Please use Edit Airport to edit and re-save " & LHSectorDeparture & ".", "Pocket RosterLog Error")
                 End Try
                 inFile3.Close()
@@ -964,6 +966,7 @@ Partial Public Class FlightReport
                     Loop
 
                 Catch ex1 As Exception
+                    String1 = ""
                     MessageBox.Show("Exception - failed to loop.")
 
                 End Try
@@ -1098,9 +1101,7 @@ Partial Public Class FlightReport
                     REMTimeOfFlight = New TimeSpan(Hour(CDate(Sec1STD)), Minute(CDate(Sec1STD)), 0)
                     REMTimeOfFlight2 = CDate(Sec2STD)
                     REMTimeOfFlight3 = REMTimeOfFlight2.Subtract(REMTimeOfFlight)
-                    ' For sector 1, the standby wait must exceed 4:00 to add a sector. The same
-                    ' test on later sectors uses 3:00.
-                    If REMTimeOfFlight3 > #4:00:00 AM# Then
+                    If REMTimeOfFlight3 > #3:00:00 AM# Then
                         PrevDutyChk = PrevDutyChk + 1
                         NotesWarn.Visible = True
                         NotesWarn.BackColor = Color.DarkOrange
@@ -2149,6 +2150,7 @@ Partial Public Class FlightReport
                             j = j + 1
                         Loop
                     Catch ex As Exception
+                        String1 = ""
                     End Try
                     inFile3.Close()
                     Duty2day = Stringy(1)
@@ -2330,6 +2332,7 @@ Partial Public Class FlightReport
                             j = j + 1
                         Loop
                     Catch ex4 As Exception
+                        String1 = ""
 
                     End Try
                     inFile7.Close()
@@ -2579,6 +2582,7 @@ Partial Public Class FlightReport
                             j = j + 1
                         Loop
                     Catch ex4 As Exception
+                        String1 = ""
 
                     End Try
                     inFile7.Close()
@@ -2729,6 +2733,7 @@ Partial Public Class FlightReport
                                 j = j + 1
                             Loop
                         Catch ex As Exception
+                            String1 = ""
                         End Try
                         inFile3.Close()
 
@@ -3188,22 +3193,22 @@ Partial Public Class FlightReport
         End If
 
         ' These only warn. The save still goes ahead.
-        If Sec1ATA <> "" And Sec1STD = "" Then
+        If Sec1ATA <> "" And Sec1ATD = "" Then
             MessageBox.Show("Enter Sector 1's actual departure time", "RosterLog - Incorrect Input")
         End If
-        If Sec2ATA <> "" And Sec2STD = "" Then
+        If Sec2ATA <> "" And Sec2ATD = "" Then
             MessageBox.Show("Enter Sector 2's actual departure time", "RosterLog - Incorrect Input")
         End If
-        If Sec3ATA <> "" And Sec3STD = "" Then
+        If Sec3ATA <> "" And Sec3ATD = "" Then
             MessageBox.Show("Enter Sector 3's actual departure time", "RosterLog - Incorrect Input")
         End If
-        If Sec4ATA <> "" And Sec4STD = "" Then
+        If Sec4ATA <> "" And Sec4ATD = "" Then
             MessageBox.Show("Enter Sector 4's actual departure time", "RosterLog - Incorrect Input")
         End If
-        If Sec5ATA <> "" And Sec5STD = "" Then
+        If Sec5ATA <> "" And Sec5ATD = "" Then
             MessageBox.Show("Enter Sector 5's actual departure time", "RosterLog - Incorrect Input")
         End If
-        If Sec6ATA <> "" And Sec6STD = "" Then
+        If Sec6ATA <> "" And Sec6ATD = "" Then
             MessageBox.Show("Enter Sector 6's actual departure time", "RosterLog - Incorrect Input")
         End If
 

@@ -399,8 +399,8 @@ Partial Public Class FlightReport
             Array.Clear(Stringy, 1, 25)
             Try
                 ' Reads fields 1 to 24. Every field, including the last, must end with a comma. At
-                ' end of file Peek returns -1, Chr(-1) throws, and the empty Catch stops reading,
-                ' so the remaining fields stay cleared.
+                ' end of file Peek returns -1, Chr(-1) throws, and the Catch stops reading and
+                ' drops the unfinished field, so the remaining fields stay cleared.
                 While I <> 25
                     ' 34 is a double quote and 35 is '#'. A field may begin with '#' or a quote,
                     ' followed by one more quote, and these are dropped before its text.
@@ -426,6 +426,7 @@ Partial Public Class FlightReport
                     I = I + 1
                 End While
             Catch ex As Exception
+                String1 = ""
             End Try
             ' Also reached when reading stopped early at end of file.
             rdrAllow.Close()
@@ -558,6 +559,7 @@ Partial Public Class FlightReport
                         I = I + 1
                     End While
                 Catch ex As Exception
+                    String1 = ""
                 End Try
                 rdrAllow.Close()
 
@@ -569,7 +571,7 @@ Partial Public Class FlightReport
             End Try
 
             ' 0 selects the domestic rate, 1 the international rate and 2 the LH rate. Any other
-            ' value shows the error below.
+            ' value shows the error below and leaves the rate and value fields unfilled.
             SelectLayOAirport = CInt(Stringy(1))
         End If
 
@@ -586,6 +588,7 @@ Partial Public Class FlightReport
                 AllowRate = MiAllowLH
             Case Else
                 MessageBox.Show("Layover Allowance Rate not recognised.  Error Code 8685", "RosterLog - Error")
+                Exit Function
         End Select
 
         'make calculations

@@ -90,7 +90,7 @@ Partial Public Class FlightReport
             masterloop = 1
             If System.IO.File.Exists(Replace(Path & "LogBook\" & Format(CDate(RptDate.Text).AddDays(Loopy), "yy MM dd") & ".rld", "\", "/")) Then
                 Try
-                    Dim File2 As New System.IO.StreamReader("My Documents\RosterLog\LogBook\" & Format(CDate(RptDate.Text).AddDays(Loopy), "yy MM dd") & ".rld")
+                    Dim File2 As New System.IO.StreamReader(Path & "LogBook\" & Format(CDate(RptDate.Text).AddDays(Loopy), "yy MM dd") & ".rld")
                     Array.Clear(Stringy, 1, 25)
                     Try
                         While masterloop <> 25
@@ -116,6 +116,7 @@ Partial Public Class FlightReport
                             masterloop = masterloop + 1
                         End While
                     Catch ex As Exception
+                        String1 = ""
                     End Try
                     File2.Close()
                 Catch ex As Exception

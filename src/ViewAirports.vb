@@ -102,6 +102,7 @@ Public Class ViewAirports
                     n = n + 1
                 Loop
             Catch ex As ArgumentException
+                String1 = ""
 
             End Try
             StationFile.Close()

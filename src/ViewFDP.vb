@@ -49,10 +49,10 @@ Public Class ViewFDP
         If LocalReportTime.Text = "" Then
             LocalReportTime.Text = "06:00"
         Else
-            ' At 00:00, stepping back would go below Date.MinValue, so the wrap to 23:55 is
-            ' written out directly.
-            If LocalReportTime.Text = "00:00" Then
-                LocalReportTime.Text = "23:55"
+            ' Before 00:05, stepping back would go below Date.MinValue, so 23:55 is added
+            ' instead, for example 00:03 becomes 23:58.
+            If LocalReportTime.Text < "00:05" Then
+                LocalReportTime.Text = Format(CDate(LocalReportTime.Text).AddMinutes(1435), "t")
             Else
                 Dim tmpdate As Date
                 tmpdate = LocalReportTime.Text
@@ -125,9 +125,9 @@ Public Class ViewFDP
                 NumberOfSectors.Text = CInt(NumberOfSectors.Text) - 1
             End If
         End If
-        If LastArrivalTime.Text = "" Then
+        If LastArrivalTime.Text = "" And LocalReportTime.Text <> "" Then
             ' The default last arrival is report time plus 9 hours, so 06:00 gives 15:00. It is
-            ' filled only when the field is empty.
+            ' filled only when the field is empty and a report time is entered.
             LastArrivalTime.Text = Format(CDate(LocalReportTime.Text).AddHours(9), "t")
         End If
         ClearScreen()
@@ -140,7 +140,7 @@ Public Class ViewFDP
         Else
             NumberOfSectors.Text = CInt(NumberOfSectors.Text) + 1
         End If
-        If LastArrivalTime.Text = "" Then
+        If LastArrivalTime.Text = "" And LocalReportTime.Text <> "" Then
             LastArrivalTime.Text = Format(CDate(LocalReportTime.Text).AddHours(9), "t")
         End If
         ClearScreen()
@@ -173,8 +173,8 @@ Public Class ViewFDP
         If LastArrivalTime.Text = "" Then
             LastArrivalTime.Text = "15:00"
         Else
-            If LastArrivalTime.Text = "00:00" Then
-                LastArrivalTime.Text = "23:55"
+            If LastArrivalTime.Text < "00:05" Then
+                LastArrivalTime.Text = Format(CDate(LastArrivalTime.Text).AddMinutes(1435), "t")
             Else
                 Dim tmpdate As Date
                 tmpdate = LastArrivalTime.Text
@@ -265,8 +265,8 @@ Public Class ViewFDP
         If OffDuty.Text = "" Then
             OffDuty.Text = "15:00"
         Else
-            If OffDuty.Text = "00:00" Then
-                OffDuty.Text = "23:55"
+            If OffDuty.Text < "00:05" Then
+                OffDuty.Text = Format(CDate(OffDuty.Text).AddMinutes(1435), "t")
             Else
                 Dim tmpdate As Date
                 tmpdate = OffDuty.Text
@@ -308,8 +308,12 @@ Public Class ViewFDP
             Dim tmpdate As Date
             tmpdate = MinRest.Text
             ' MinRest is held as a time of day, so it can only represent 00:00 to 23:59. Values
-            ' outside that range wrap.
-            MinRest.Text = Format(tmpdate.AddMinutes(-30), "t")
+            ' outside that range wrap: before 00:30, 23:30 is added instead.
+            If MinRest.Text < "00:30" Then
+                MinRest.Text = Format(tmpdate.AddMinutes(1410), "t")
+            Else
+                MinRest.Text = Format(tmpdate.AddMinutes(-30), "t")
+            End If
         End If
         ClearScreen()
 
@@ -457,9 +461,9 @@ Public Class ViewFDP
             ' DateDiff gives whole minutes, and 600000000 is the number of 100-nanosecond ticks in
             ' one minute, so the new Date's time of day is the duty length. For example, report
             ' 06:00 and arrival 15:00 give 540 minutes, or 324000000000 ticks, which shows as
-            ' 09:00. A negative difference makes the Date constructor throw, which lands in the
-            ' Catch.
-            tempactualfdp = New Date(DateDiff(DateInterval.Minute, CDate(LocalReportTime.Text), CDate(LastArrivalTime.Text)) * 600000000)
+            ' 09:00. An arrival earlier in the day than the report is on the next day, so a day
+            ' (1440 minutes) is added: report 20:00 and arrival 02:00 give 06:00.
+            tempactualfdp = New Date(((DateDiff(DateInterval.Minute, CDate(LocalReportTime.Text), CDate(LastArrivalTime.Text)) + 1440) Mod 1440) * 600000000)
             ActualFDP.Text = Format(tempactualfdp, "t")
         Catch ex As Exception
             MessageBox.Show("Error in calculating Duty Period.", "Pocket RosterLog", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)

@@ -27,6 +27,10 @@ Public Class ViewRoster
     End Sub
 
     Private Sub ForwardAWeek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ForwardAWeek.Click
+        ' The labels taken off the panel are disposed, so their window handles are freed.
+        Do Until Panel1.Controls.Count = 0
+            Panel1.Controls(0).Dispose()
+        Loop
         Panel1.Controls.Clear()
         ' If GetRoster throws, BigStartDate is not moved, so the next press steps from the same
         ' week.
@@ -35,6 +39,9 @@ Public Class ViewRoster
     End Sub
 
     Private Sub BackAWeek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackAWeek.Click
+        Do Until Panel1.Controls.Count = 0
+            Panel1.Controls(0).Dispose()
+        Loop
         Panel1.Controls.Clear()
         GetRoster(BigStartDate.AddDays(-7))
         BigStartDate = BigStartDate.AddDays(-7)
@@ -100,6 +107,7 @@ Public Class ViewRoster
                     LineCount = LineCount + 1
                 Loop
             Catch ex As Exception
+                Temp = ""
 
             End Try
             dr.Close()
@@ -185,6 +193,7 @@ Public Class ViewRoster
                         LineCount = LineCount + 1
                     Loop
                 Catch ex As Exception
+                    Temp = ""
                 End Try
                 sr.Close()
                 DutyLength = PossibleDutyType(1)
@@ -288,9 +297,9 @@ Public Class ViewRoster
             transition = daylightSavings.ToLocalTime(test)
             If Not (daylightSavings.IsDaylightSavingTime(transition)) Then DSTSupport = 0 Else DSTSupport = 1
 
-            ' These codes carry no clock time and must be caught here, as CDate on them below
-            ' would fail.
-            If (StartDuty = "Off") Or (StartDuty = "Leave") Or (StartDuty = "Sick") Or (StartDuty = "CDR") Or (StartDuty = "History") Or (StartDuty = "Reserve") Or (StartDuty = "LO") Or (StartDuty = "DFOD") Or (StartDuty = "DODR") Or (StartDuty = "Previous") Then
+            ' These codes, and any other text that is not a time, carry no clock time and must be
+            ' caught here, as CDate on them below would fail.
+            If Not IsDate(StartDuty) Or (StartDuty = "Off") Or (StartDuty = "Leave") Or (StartDuty = "Sick") Or (StartDuty = "CDR") Or (StartDuty = "History") Or (StartDuty = "Reserve") Or (StartDuty = "LO") Or (StartDuty = "DFOD") Or (StartDuty = "DODR") Or (StartDuty = "Previous") Then
                 Select Case StartDuty
                     Case "LO"
                         FollowOn = "00:00  Lay Over"
@@ -354,9 +363,9 @@ Public Class ViewRoster
                 ' Read by the next day if its report field is "Previous".
                 YesterdaysOffDuty = Format(FlyPlusFollow, "t")
 
-                ' Only whole hours are summed here, so a 20:50 report with a 4:30 duty gives 24
-                ' and no next-day note, although it ends at 01:20.
-                If Hour(DSTgoer) + Hour(CDate(DutyLength)) > 24 Then
+                ' Hours and minutes are summed, so a 20:50 report with a 4:30 duty gives 25.33 and
+                ' the note that it ends the next day, at 01:20.
+                If Hour(DSTgoer) + (Minute(DSTgoer) / 60) + Hour(CDate(DutyLength)) + (Minute(CDate(DutyLength)) / 60) > 24 Then
                     FPFNow = " (Duty ends " & WeekdayName(Weekday(StartDate2.AddDays(1), FirstDayOfWeek.Monday), True, FirstDayOfWeek.Monday) & ")"
 
                 Else
@@ -392,6 +401,7 @@ Public Class ViewRoster
                                 LineCount = LineCount + 1
                             Loop
                         Catch ex As Exception
+                            Temp = ""
 
                         End Try
                         bg.Close()

@@ -53,6 +53,7 @@ Public Class ViewTimetable
                     Counter += 1
                 Loop
             Catch ex As Exception
+                String1 = ""
             End Try
             Reader.Close()
         Catch ex As Exception

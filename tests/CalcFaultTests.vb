@@ -55,11 +55,44 @@ Public Class CalcFaultTests
     End Sub
 
     <Fact>
-    Public Sub ALayOverBeforeADayNotSavedNamesThatDay()
+    Public Sub ALayOverIsSavedWithNoDayBeforeItOrAfterIt()
+        Start()
+        ChooseDayWord(Main, "Tue 08 Dec 26", "Lay Over")
+        ' Saved again, the day's own file holds LO.
+        ChooseDayWord(Main, "Tue 08 Dec 26", "Lay Over")
+        Assert.Contains("RosterLog - Error: Layover Airport not found.  Error Code 6586", Shown)
+        Assert.StartsWith("""00:00"",""00:00"",""LO"",", IO.File.ReadAllText(DayFile(#12/8/2026#)))
+        LogDay(Main, #12/7/2026#, "123", "07:00", "08:20")
+        ChooseDayWord(Main, "Tue 08 Dec 26", "Lay Over")
+        Assert.Equal("£1.50", Main.RateValue1.Text)
+        Assert.DoesNotContain(Shown, Function(Text) Text.Contains("Unable to locate"))
+    End Sub
+
+    <Fact>
+    Public Sub ALayOverAtAnAirportOfNoKnownClassSaysSo()
+        Dim Airport As String = "My Documents/RosterLog/Airports/EDI.rlt"
+        IO.File.WriteAllText(Airport, "3" & IO.File.ReadAllText(Airport).Substring(1))
         Start()
         LogDay(Main, #12/7/2026#, "123", "07:00", "08:20")
         ChooseDayWord(Main, "Tue 08 Dec 26", "Lay Over")
-        Assert.Contains("Pocket RosterLog File Error: Unable to locate the LO file for 09 Dec 26", Shown)
+        Assert.Equal("RosterLog - Error: Layover Allowance Rate not recognised.  Error Code 8685", Shown.Last())
+        Assert.Equal("", Main.RateValue1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AnAirportStandbyOfOverThreeHoursAddsASector()
+        Start()
+        Main.RptDate.Text = "Mon 07 Dec 26"
+        Main.TabControl1.SelectedIndex = 1
+        EnterSector(Main, "ESA", "", "")
+        Main.SDep.Text = "LHR"
+        Main.SDes.Text = "LHR"
+        Main.SSTD.Text = "08:00"
+        Main.SSTA.Text = "11:00"
+        Main.S2btn.PerformClick()
+        EnterSector(Main, "200", "11:30", "12:40")
+        Main.TabControl1.SelectedIndex = 0
+        Assert.Contains("Airport Standby for more than 3 hours", Main.NotesText.Text)
     End Sub
 
     <Fact>

@@ -35,6 +35,12 @@ Public Class MainFormTests
         Main.TabControl1.SelectedIndex = 1
         EnterSector(Main, "200", "", "")
         Assert.Equal({"LHR", "CDG", "11:30", "12:40", "PF"}, {Main.SDep.Text, Main.SDes.Text, Main.SSTD.Text, Main.SSTA.Text, Main.SDty.Text})
+        ' A timetable file whose last field has no comma leaves nothing for the next flight read.
+        Dim Text As String = IO.File.ReadAllText("My Documents/RosterLog/Timetable/123.rlt")
+        IO.File.WriteAllText("My Documents/RosterLog/Timetable/777.rlt", Text.TrimEnd(","c) & vbCrLf)
+        EnterSector(Main, "777", "", "")
+        EnterSector(Main, "200", "", "")
+        Assert.Equal("LHR", Main.SDep.Text)
         Main.RptDate.Text = "Sun 13 Dec 26"
         EnterSector(Main, "200", "", "")
         Assert.StartsWith("RosterLog - BD200 Error: BD200 is not scheduled to operate on this day.", Shown.Last())
@@ -63,6 +69,11 @@ Public Class MainFormTests
             Times.Add(Main.SATA.Text)
         Next
         Assert.Equal({"07:00", "07:05", "07:04", "07:05", "07:00", "06:55", "08:20", "08:25", "08:24", "08:19"}, Times)
+        Main.SATD.Text = "00:03"
+        Main.S1DLess5.PerformClick()
+        Main.SATA.Text = "00:02"
+        Main.S1ALess5.PerformClick()
+        Assert.Equal({"23:58", "23:57"}, {Main.SATD.Text, Main.SATA.Text})
     End Sub
 
     <Fact>

@@ -12,4 +12,13 @@ Public Class StartTests
         Assert.Single(Shown)
         Assert.StartsWith("Pocket RosterLog: This is the Trial version", Shown(0))
     End Sub
+
+    <Fact>
+    Public Sub ABlankMaximumRestInTheDetailsTakesTheDefaults()
+        Dim Details As String = "My Documents/RosterLog/Logbook/Details.rld"
+        IO.File.WriteAllText(Details, IO.File.ReadAllText(Details).Replace("""15:00"",""15:00""", """"","""""))
+        Dim Main As FlightReport = StartProgram()
+        Assert.Equal(#3:00:00 PM#, Field(Main, "MaxRestAway"))
+        Assert.Equal(Format(Today, "ddd dd MMM yy"), Main.RptDate.Text)
+    End Sub
 End Class

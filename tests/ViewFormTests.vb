@@ -43,6 +43,24 @@ Public Class ViewFormTests
     End Sub
 
     <Fact>
+    Public Sub TheFdpTimesWrapPastMidnightAndAnOvernightDutyCalculates()
+        Dim View As ViewFDP = Opened(Of ViewFDP)(Main.MenuItem6)
+        View.LocalReportTime.Text = ""
+        View.SectorsMore1.PerformClick()
+        View.LocalReportTime.Text = "00:04"
+        View.RptLess5.PerformClick()
+        View.LastArrivalTime.Text = "00:03"
+        View.ArrLess5.PerformClick()
+        View.OffDuty.Text = "00:02"
+        View.OffDutyLess5.PerformClick()
+        Assert.Equal({"23:59", "23:58", "23:57"}, {View.LocalReportTime.Text, View.LastArrivalTime.Text, View.OffDuty.Text})
+        View.LocalReportTime.Text = "20:00"
+        View.LastArrivalTime.Text = "02:00"
+        View.Calculatebtn.PerformClick()
+        Assert.Equal("06:00", View.ActualFDP.Text)
+    End Sub
+
+    <Fact>
     Public Sub CalculateBandsTheReportByTheGmtToLocalShown()
         Dim View As ViewFDP = Opened(Of ViewFDP)(Main.MenuItem6)
         View.RptLess30.PerformClick()
@@ -70,6 +88,17 @@ Public Class ViewFormTests
         Assert.Equal("06:00  LHR EDI", Shows()(4))
         View.CloseRoster.PerformClick()
         Assert.True(View.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub TheRosterShowsADayWithNoReportTimeAndTheDayAfterAShortFile()
+        SetField(Main, "DenySave", 0)
+        LogDay(Main, Today.AddDays(1), "123", "07:00", "08:20")
+        IO.File.WriteAllText(DayFile(Today), """00:00"",""00:00"",""Off""")
+        IO.File.WriteAllText(DayFile(Today.AddDays(2)), """08:00"",""00:00"","""",")
+        Dim View As ViewRoster = Opened(Of ViewRoster)(Main.MenuItem14)
+        Dim Shows = View.Panel1.Controls.Cast(Of Control)().Select(Function(L) L.Text)
+        Assert.Equal({"06:00  LHR EDI", "08:50 LO", Format(Today.AddDays(2), "ddd dd MMM"), "", ""}, Shows.Skip(4).Take(5))
     End Sub
 
     <Fact>
@@ -126,7 +155,22 @@ Public Class ViewFormTests
     End Sub
 
     <Fact>
-    Public Sub EditAirportsRefusesATimeThatDoesNotParse()
+    Public Sub EditAirportsLoadsAnAirportAfterAShortFileAndKeepsTheOffsetAtOrAboveNought()
+        Dim Text As String = IO.File.ReadAllText("My Documents/RosterLog/Airports/LHR.rlt")
+        IO.File.WriteAllText("My Documents/RosterLog/Airports/XXX.rlt", Text.Remove(Text.IndexOf(",#")))
+        Dim Edit As EditAirports = Opened(Of EditAirports)(Main.MenuItem11)
+        Edit.Airport.Text = "XXX"
+        Edit.LoadAirport.PerformClick()
+        Edit.Airport.Text = "LHR"
+        Edit.LoadAirport.PerformClick()
+        Assert.Equal({"00:00", "London Heathrow"}, {Edit.UKTimeAdd.Text, Edit.AprtName.Text})
+        Edit.UKTimeAdd.Text = "00:30"
+        Edit.TimeZoneLess1btn.PerformClick()
+        Assert.Equal("00:00", Edit.UKTimeAdd.Text)
+    End Sub
+
+    <Fact>
+    Public Sub EditAirportsRefusesATimeThatDoesNotParseAndAComma()
         Dim Before As String = IO.File.ReadAllText("My Documents/RosterLog/Airports/LHR.rlt")
         Dim Edit As EditAirports = Opened(Of EditAirports)(Main.MenuItem11)
         Edit.Airport.Text = "LHR"
@@ -134,6 +178,10 @@ Public Class ViewFormTests
         Edit.ODPax.Text = "25:70"
         Edit.SaveAirport.PerformClick()
         Assert.StartsWith("RosterLog - Input Error: Please check that all times have", Shown.Last())
+        Edit.ODPax.Text = "00:15"
+        Edit.AirportNotesTxt.Text = "Stand 5, gate 3"
+        Edit.SaveAirport.PerformClick()
+        Assert.StartsWith("RosterLog - Input Error: Please remove any commas", Shown.Last())
         Assert.Equal(Before, IO.File.ReadAllText("My Documents/RosterLog/Airports/LHR.rlt"))
     End Sub
 End Class
