@@ -22,6 +22,20 @@ Public Class CalcFaultTests
         IO.File.WriteAllText(DayFile(Day), """05:00"",""03:00"",""History""" & Text.Substring(Text.IndexOf(",""", Text.IndexOf("Off"))))
     End Sub
 
+    ''' <summary>Logs a standby at LHR from the given time to 11:00, then flight 200, and calculates the day.</summary>
+    Private Sub LogStandbyThenFlight(ByVal Day As String, ByVal Code As String, ByVal From As String)
+        Main.RptDate.Text = Day
+        Main.TabControl1.SelectedIndex = 1
+        EnterSector(Main, Code, "", "")
+        Main.SDep.Text = "LHR"
+        Main.SDes.Text = "LHR"
+        Main.SSTD.Text = From
+        Main.SSTA.Text = "11:00"
+        Main.S2btn.PerformClick()
+        EnterSector(Main, "200", "11:30", "12:40")
+        Main.TabControl1.SelectedIndex = 0
+    End Sub
+
     <Fact>
     Public Sub SectorOnesNightStaysWithItsDay()
         Start()
@@ -82,16 +96,7 @@ Public Class CalcFaultTests
     <Fact>
     Public Sub AnAirportStandbyOfOverThreeHoursAddsASector()
         Start()
-        Main.RptDate.Text = "Mon 07 Dec 26"
-        Main.TabControl1.SelectedIndex = 1
-        EnterSector(Main, "ESA", "", "")
-        Main.SDep.Text = "LHR"
-        Main.SDes.Text = "LHR"
-        Main.SSTD.Text = "08:00"
-        Main.SSTA.Text = "11:00"
-        Main.S2btn.PerformClick()
-        EnterSector(Main, "200", "11:30", "12:40")
-        Main.TabControl1.SelectedIndex = 0
+        LogStandbyThenFlight("Mon 07 Dec 26", "ESA", "08:00")
         Assert.Contains("Airport Standby for more than 3 hours", Main.NotesText.Text)
     End Sub
 
@@ -139,16 +144,7 @@ Public Class CalcFaultTests
         Start()
         LogDay(Main, #12/8/2026#, "123", "07:00", "08:20")
         LogDay(Main, #12/10/2026#, "200", "11:30", "12:40")
-        Main.RptDate.Text = "Wed 09 Dec 26"
-        Main.TabControl1.SelectedIndex = 1
-        EnterSector(Main, "ESM", "", "")
-        Main.SDep.Text = "LHR"
-        Main.SDes.Text = "LHR"
-        Main.SSTD.Text = "05:00"
-        Main.SSTA.Text = "11:00"
-        Main.S2btn.PerformClick()
-        EnterSector(Main, "200", "11:30", "12:40")
-        Main.TabControl1.SelectedIndex = 0
+        LogStandbyThenFlight("Wed 09 Dec 26", "ESM", "05:00")
         Dim Rest As String = Main.LHPrecedingRestlbl.Text
         Main.ForwardDaybtn.PerformClick()
         Main.BackDaybtn.PerformClick()
