@@ -1,17 +1,5 @@
 Partial Public Class FlightReport
     Inherits System.Windows.Forms.Form
-#Region " Windows Form Designer generated code "
-
-
-    ' sector 1
-    ' sector 2
-    ' sector 3
-    'sector 4
-    'sector 5
-    'sector 6
-
-#End Region
-
     Private Function LoadSectors(ByVal Today As Date) As String
         GoBlank()
         ProgBar1.Value = ProgBar1.Value + 5
