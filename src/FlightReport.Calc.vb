@@ -1985,11 +1985,10 @@ Partial Public Class FlightReport
             NewReport = New DateTime(Year(ReportDay), Month(ReportDay), Day(ReportDay), Hour(ReportGMT), Minute(ReportGMT), 0)
             NewLongReport = NewReport
             DutyMinutes = DateDiff(DateInterval.Minute, NewReport, LastArrival)
-            ' DateTime ticks are 100 ns, so 600,000,000 ticks make one minute. 615 minutes becomes
-            ' 10:15 on 1 Jan 0001, and "t" shows only that time of day. A negative minute count
-            ' throws, so LastArrival must not come before NewReport. A duty of 24 hours or more
-            ' shows only the part past whole days.
-            ActualFDP = New DateTime(DutyMinutes * 600000000)
+            ' Counted in ticks, 615 minutes becomes 10:15 on 1 Jan 0001, and "t" shows only that
+            ' time of day. A negative minute count throws, so LastArrival must not come before
+            ' NewReport. A duty of 24 hours or more shows only the part past whole days.
+            ActualFDP = New DateTime(DutyMinutes * TimeSpan.TicksPerMinute)
             If PrevDutyChk = 0 Then
                 AFDP.Text = ""
                 ActualFDP = #2:00:00 AM#
@@ -2075,7 +2074,7 @@ Partial Public Class FlightReport
             DutyMins = DutyMins + Hour(StandbyDuty) * 60 + Minute(StandbyDuty) - NightCredit - LateCredit
             ' Same ticks-per-minute conversion as ActualFDP. 700 minutes shows as 11:40. A
             ' negative DutyMins throws here, because nothing catches it.
-            DutyTodayTime = New DateTime(DutyMins * 600000000)
+            DutyTodayTime = New DateTime(DutyMins * TimeSpan.TicksPerMinute)
             DutyToday.Text = Format(DutyTodayTime, "t")
             ' SecondLocalReport is kept between runs. Resetting it to 00:00 means the next run's
             ' night-credit test treats it as "no second report" unless a standby sets it.
@@ -3094,16 +3093,16 @@ Partial Public Class FlightReport
 
         End If
 
-        Dim DiffSidt As Long
-        Dim DiffSidt2 As DateTime
+        Dim PlannedMinutes As Long
+        Dim PlannedTime As DateTime
         Try
             ' The planned duty runs from the report to the scheduled off duty. Both are module
             ' fields, so on a non-working day they hold whatever values they had before.
-            DiffSidt = DateDiff(DateInterval.Minute, NewLongReport, SchOffDutyTime, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+            PlannedMinutes = DateDiff(DateInterval.Minute, NewLongReport, SchOffDutyTime, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
             ' Same conversion again. If the scheduled off duty comes before the report, the minute
             ' count is negative and New DateTime throws. The Catch then records 00:00.
-            DiffSidt2 = New DateTime(DiffSidt * 600000000)
-            PlannedDuty = Format(DiffSidt2, "t")
+            PlannedTime = New DateTime(PlannedMinutes * TimeSpan.TicksPerMinute)
+            PlannedDuty = Format(PlannedTime, "t")
         Catch ex As Exception
             PlannedDuty = Format(CDate("00:00"), "t")
         End Try

@@ -538,11 +538,10 @@ Partial Public Class FlightReport
             Dim DepTime As New Date(Year(CDate(RptDate.Text)), Month(CDate(RptDate.Text)), Day(CDate(RptDate.Text)), Hour(STD), Minute(STD), 0)
             ArrTime = New Date(Year(CDate(RptDate.Text).AddDays(DayOffset)), Month(CDate(RptDate.Text).AddDays(DayOffset)), Day(CDate(RptDate.Text).AddDays(DayOffset)), Hour(STA), Minute(STA), 0)
             Minutes = DateDiff(DateInterval.Minute, DepTime, ArrTime)
-            ' One minute is 600,000,000 ticks of 100 ns. For example, STD 22:30 and STA 01:15 give
-            ' a day offset of 1 and 165 minutes, which becomes a Date of 1 January in year 1 at
-            ' 02:45. Because the offset is at most one day, the duration always stays below 24
-            ' hours.
-            Duration = New Date(Minutes * 600000000L)
+            ' For example, STD 22:30 and STA 01:15 give a day offset of 1 and 165 minutes, which
+            ' becomes a Date of 1 January in year 1 at 02:45. Because the offset is at most one day,
+            ' the duration always stays below 24 hours.
+            Duration = New Date(Minutes * TimeSpan.TicksPerMinute)
             FlightTime = Duration
         Else
             FlightTime = Nothing

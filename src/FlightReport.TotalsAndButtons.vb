@@ -251,16 +251,16 @@ Partial Public Class FlightReport
             SplitEnd = SplitEnd.AddDays(1)
         End If
 
-        MinsDiff = DateAndTime.DateDiff(DateInterval.Minute, SplitStart, SplitEnd)
+        MinsDiff = DateDiff(DateInterval.Minute, SplitStart, SplitEnd)
         ' Thirty minutes come off the gap before halving. Example: 22:00 to 04:00 is 360 minutes,
         ' (360 - 30) / 2 = 165, shown as 02:45. The Double from / is rounded into Long with halves
         ' to even, so 165.5 becomes 166.
         Rest = (MinsDiff - 30) / 2
 
-        ' One minute is 600000000 ticks, so this builds a Date whose time of day is the rest
-        ' period; only the time part means anything. A gap under 30 minutes gives a negative tick
-        ' count, which the Date constructor rejects.
-        StandBy = New Date(Rest * 600000000)
+        ' This builds a Date whose time of day is the rest period; only the time part means
+        ' anything. A gap under 30 minutes gives a negative tick count, which the Date
+        ' constructor rejects.
+        StandBy = New Date(Rest * TimeSpan.TicksPerMinute)
 
         result = StandBy
 

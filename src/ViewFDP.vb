@@ -458,12 +458,11 @@ Public Class ViewFDP
         Dim tempactualfdp As Date
 
         Try
-            ' DateDiff gives whole minutes, and 600000000 is the number of 100-nanosecond ticks in
-            ' one minute, so the new Date's time of day is the duty length. For example, report
-            ' 06:00 and arrival 15:00 give 540 minutes, or 324000000000 ticks, which shows as
-            ' 09:00. An arrival earlier in the day than the report is on the next day, so a day
-            ' (1440 minutes) is added: report 20:00 and arrival 02:00 give 06:00.
-            tempactualfdp = New Date(((DateDiff(DateInterval.Minute, CDate(LocalReportTime.Text), CDate(LastArrivalTime.Text)) + 1440) Mod 1440) * 600000000)
+            ' DateDiff gives whole minutes, and the new Date's time of day is the duty length. For
+            ' example, report 06:00 and arrival 15:00 give 540 minutes, which shows as 09:00. An
+            ' arrival earlier in the day than the report is on the next day, so a day (1440 minutes)
+            ' is added: report 20:00 and arrival 02:00 give 06:00.
+            tempactualfdp = New Date(((DateDiff(DateInterval.Minute, CDate(LocalReportTime.Text), CDate(LastArrivalTime.Text)) + 1440) Mod 1440) * TimeSpan.TicksPerMinute)
             ActualFDP.Text = Format(tempactualfdp, "t")
         Catch ex As Exception
             MessageBox.Show("Error in calculating Duty Period.", "Pocket RosterLog", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
