@@ -48,20 +48,20 @@ Partial Public Class EditAirports
         End If
 
 
-        Dim var As Date
+        Dim ParsedTime As Date
         Dim SW As System.IO.StreamWriter
 
         Try
             ' These assignments only validate the times: conversion to Date throws on text that
             ' isn't a time, and an empty box fails too. The save then stops before any file is
             ' written.
-            var = UKTimeAdd.Text
-            var = RptFly.Text
-            var = RptPax.Text
-            var = RptOther.Text
-            var = ODFly.Text
-            var = ODPax.Text
-            var = ODOther.Text
+            ParsedTime = UKTimeAdd.Text
+            ParsedTime = RptFly.Text
+            ParsedTime = RptPax.Text
+            ParsedTime = RptOther.Text
+            ParsedTime = ODFly.Text
+            ParsedTime = ODPax.Text
+            ParsedTime = ODOther.Text
         Catch ex As Exception
             MessageBox.Show("Please check that all times have" & vbNewLine & "been entered in the hh:mm format.", "RosterLog - Input Error")
             Exit Function
@@ -138,7 +138,7 @@ Partial Public Class EditAirports
     Private Sub LoadAirport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadAirport.Click
         Dim SR As System.IO.StreamReader
         Dim i As Integer
-        Dim FromIsEdit, ToISEdit, FromPax, FromODIsEdit, ToODIsEdit, ToPax As Date
+        Dim ReportFly, ReportOther, OffDutyOther, OffDutyPax, OffDutyFly, ReportPax As Date
         Dim DomInt As Integer
 
         UKTimeAdd.Text = ""
@@ -218,15 +218,12 @@ Partial Public Class EditAirports
         DomInt = CInt(Stringy(1))
 
         UKTimeAdd.Text = Stringy(2)
-        ' The temporary names don't match the fields they hold; the file position decides the
-        ' field. Slot 3 goes back to RptFly, 4 to RptPax, 5 to RptOther, 6 to ODFly, 7 to ODPax
-        ' and 8 to ODOther.
-        FromIsEdit = CDate(Stringy(3))
-        ToPax = CDate(Stringy(4))
-        ToISEdit = CDate(Stringy(5))
-        ToODIsEdit = CDate(Stringy(6))
-        FromODIsEdit = CDate(Stringy(7))
-        FromPax = CDate(Stringy(8))
+        ReportFly = CDate(Stringy(3))
+        ReportPax = CDate(Stringy(4))
+        ReportOther = CDate(Stringy(5))
+        OffDutyFly = CDate(Stringy(6))
+        OffDutyPax = CDate(Stringy(7))
+        OffDutyOther = CDate(Stringy(8))
         ATISDep.Text = Stringy(9)
         ATISArr.Text = Stringy(10)
         Alt1.Text = Stringy(11)
@@ -268,12 +265,12 @@ Partial Public Class EditAirports
 
         ' "t" is the short time pattern, so a stored "06:30" shows again as a time of day, without
         ' the date part.
-        RptFly.Text = Format(FromIsEdit, "t")
-        RptPax.Text = Format(ToPax, "t")
-        RptOther.Text = Format(ToISEdit, "t")
-        ODFly.Text = Format(ToODIsEdit, "t")
-        ODPax.Text = Format(FromODIsEdit, "t")
-        ODOther.Text = Format(FromPax, "t")
+        RptFly.Text = Format(ReportFly, "t")
+        RptPax.Text = Format(ReportPax, "t")
+        RptOther.Text = Format(ReportOther, "t")
+        ODFly.Text = Format(OffDutyFly, "t")
+        ODPax.Text = Format(OffDutyPax, "t")
+        ODOther.Text = Format(OffDutyOther, "t")
 
         If Volmet1cmbo.Text = "#FALSE#" Or Volmet1cmbo.Text = "#TRUE#" Then
             MessageBox.Show("This Airport file is in the old format." & vbNewLine & _

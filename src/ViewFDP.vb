@@ -337,7 +337,7 @@ Public Class ViewFDP
         ' The parse only tests the text, and the value is discarded. Unparsable text is replaced
         ' by the default, so the later CDate calls on this field succeed.
         Try
-            Dim dateroster As Date = LocalReportTime.Text
+            Dim ParsedTime As Date = LocalReportTime.Text
 
         Catch ex As Exception
             LocalReportTime.Text = "06:00"
@@ -355,7 +355,7 @@ Public Class ViewFDP
         End If
 
         Try
-            Dim dateroster As Date = LastArrivalTime.Text
+            Dim ParsedTime As Date = LastArrivalTime.Text
 
         Catch ex As Exception
             LastArrivalTime.Text = "15:00"
@@ -363,7 +363,7 @@ Public Class ViewFDP
         End Try
 
         Try
-            Dim dateroster As Date = MinRest.Text
+            Dim ParsedTime As Date = MinRest.Text
 
         Catch ex As Exception
             MinRest.Text = "12:30"
@@ -372,7 +372,7 @@ Public Class ViewFDP
 
         ' Off duty defaults as the arrival buttons set it, last arrival plus 30 minutes.
         Try
-            Dim dateroster As Date = OffDuty.Text
+            Dim ParsedTime As Date = OffDuty.Text
 
         Catch ex As Exception
             OffDuty.Text = Format(CDate(LastArrivalTime.Text).AddMinutes(30), "t")
