@@ -270,7 +270,7 @@ Partial Public Class FlightReport
                 Dim LayOver5 As String = ""
                 Dim LayOver6 As String = ""
                 Dim DayCounter As Single
-                Dim ResStringA As String
+                Dim OtherDayFileName As String
                 Dim inFile19 As System.IO.StreamReader
                 Dim inFile20 As System.IO.StreamReader
                 DayCounter = -1
@@ -278,12 +278,12 @@ Partial Public Class FlightReport
                 ' record's field 3 is not "LO", over at most 27 days. A DFOD day skips this walk.
                 Do While DaysDuty = "LO" And DayCounter > -28
 
-                    ResStringA = Format(CDate(RptDate.Text).AddDays(DayCounter), "yy MM dd")
+                    OtherDayFileName = Format(CDate(RptDate.Text).AddDays(DayCounter), "yy MM dd")
 
-                    If System.IO.File.Exists(Replace("My Documents\RosterLog\LogBook\" & ResStringA & ".rld", "\", "/")) = True Then
+                    If System.IO.File.Exists(Replace("My Documents\RosterLog\LogBook\" & OtherDayFileName & ".rld", "\", "/")) = True Then
                         j = 1
                         Try
-                            inFile19 = New System.IO.StreamReader("My Documents\RosterLog\Logbook\" & ResStringA & ".rld")
+                            inFile19 = New System.IO.StreamReader("My Documents\RosterLog\Logbook\" & OtherDayFileName & ".rld")
                             ' Clearing first stops values from an earlier file from surviving when
                             ' this file holds fewer fields.
                             Array.Clear(Stringy, 1, 28)
@@ -366,12 +366,12 @@ Partial Public Class FlightReport
 
                 ' Reads the next day's record so that its field 3 can show whether it is a report
                 ' time or a duty word.
-                ResStringA = Format(CDate(RptDate.Text).AddDays(1), "yy MM dd")
+                OtherDayFileName = Format(CDate(RptDate.Text).AddDays(1), "yy MM dd")
 
                 Try
                     j = 1
                     Try
-                        inFile20 = New System.IO.StreamReader("My Documents\RosterLog\Logbook\" & ResStringA & ".rld")
+                        inFile20 = New System.IO.StreamReader("My Documents\RosterLog\Logbook\" & OtherDayFileName & ".rld")
                         Array.Clear(Stringy, 1, 28)
                         Try
                             Do While j <> 27
@@ -2695,11 +2695,11 @@ Partial Public Class FlightReport
             End If
 
             'end of duty days
-            Dim CheckSol As String
+            Dim NextDayReport As String
             Dim DaysOffCount As Integer
             Dim ScanDays As Integer
             Dim Daysoffchk As Integer
-            CheckSol = ""
+            NextDayReport = ""
             DaysOffCount = 0
             ScanDays = 1
             ' Scans up to 27 days after the report date for the next day with a report. A missing
@@ -2737,27 +2737,27 @@ Partial Public Class FlightReport
                         inFile3.Close()
 
 
-                        CheckSol = Stringy(3)
+                        NextDayReport = Stringy(3)
 
                     Else
 
-                        CheckSol = "Off"
+                        NextDayReport = "Off"
                     End If
                 Catch ex As Exception
                     'unable to read the file
-                    CheckSol = "Off"
+                    NextDayReport = "Off"
 
                 End Try
 
 
                 ' Reserve counts as a working day starting at 09:00.
-                If CheckSol = "Reserve" Then
-                    CheckSol = "09:00"
+                If NextDayReport = "Reserve" Then
+                    NextDayReport = "09:00"
                 End If
 
-                If CheckSol = "Off" Or CheckSol = "Leave" Or CheckSol = "Sick" Or CheckSol = "CDR" Or CheckSol = "History" Or CheckSol = "DFOD" Or CheckSol = "Previous" Then
+                If NextDayReport = "Off" Or NextDayReport = "Leave" Or NextDayReport = "Sick" Or NextDayReport = "CDR" Or NextDayReport = "History" Or NextDayReport = "DFOD" Or NextDayReport = "Previous" Then
                     ScanDays = ScanDays + 1
-                    CheckSol = "09:00"
+                    NextDayReport = "09:00"
                 Else
                     'stop scanning days and go to check rest
                     Exit While
@@ -2861,9 +2861,9 @@ Partial Public Class FlightReport
                 End If
 
                 Try
-                    ' CheckSol holds the next working day's report text. If it is not a time, the
+                    ' NextDayReport holds the next working day's report text. If it is not a time, the
                     ' rest cannot be measured and the day is not saved.
-                    StartActTFoD = CDate(CheckSol)
+                    StartActTFoD = CDate(NextDayReport)
                 Catch ExcepCast As System.InvalidCastException
                     MessageBox.Show("TFoD + 30 Error." & vbCrLf & "This day will not save. The usual cause of this problem is an invalid" & _
                     " file for the next working day after this one.  Please check.  For more help, contact support@helpdesk.example.", "Pocket RosterLog Error")
@@ -3135,16 +3135,16 @@ Partial Public Class FlightReport
         End If
         ProgBar1.Value = ProgBar1.Value + 5
 
-        Dim Sec1NiftTest As DateTime
-        Dim Sec2NiftTest As DateTime
-        Dim Sec3NiftTest As DateTime
-        Dim Sec4NiftTest As DateTime
-        Dim Sec5NiftTest As DateTime
-        Dim Sec6NiftTest As DateTime
+        Dim Sec1NightTest As DateTime
+        Dim Sec2NightTest As DateTime
+        Dim Sec3NightTest As DateTime
+        Dim Sec4NightTest As DateTime
+        Dim Sec5NightTest As DateTime
+        Dim Sec6NightTest As DateTime
         ' Each night time must parse as a time, or the day is not saved.
         If Sec1Night <> "" Then
             Try
-                Sec1NiftTest = CDate(Sec1Night)
+                Sec1NightTest = CDate(Sec1Night)
             Catch
                 MessageBox.Show("Check that the Sector 1 Night" & vbCrLf & "time is in the hh:mm format.", "RosterLog - Incorrect Input")
                 GoTo NoDuty
@@ -3152,7 +3152,7 @@ Partial Public Class FlightReport
         End If
         If Sec2Night <> "" Then
             Try
-                Sec2NiftTest = CDate(Sec2Night)
+                Sec2NightTest = CDate(Sec2Night)
             Catch
                 MessageBox.Show("Check that the Sector 2 Night" & vbCrLf & "time is in the hh:mm format.", "RosterLog - Incorrect Input")
                 GoTo NoDuty
@@ -3160,7 +3160,7 @@ Partial Public Class FlightReport
         End If
         If Sec3Night <> "" Then
             Try
-                Sec3NiftTest = CDate(Sec3Night)
+                Sec3NightTest = CDate(Sec3Night)
             Catch
                 MessageBox.Show("Check that the Sector 3 Night" & vbCrLf & "time is in the hh:mm format.", "RosterLog - Incorrect Input")
                 GoTo NoDuty
@@ -3168,7 +3168,7 @@ Partial Public Class FlightReport
         End If
         If Sec4Night <> "" Then
             Try
-                Sec4NiftTest = CDate(Sec4Night)
+                Sec4NightTest = CDate(Sec4Night)
             Catch
                 MessageBox.Show("Check that the Sector 4 Night" & vbCrLf & "time is in the hh:mm format.", "RosterLog - Incorrect Input")
                 GoTo NoDuty
@@ -3176,7 +3176,7 @@ Partial Public Class FlightReport
         End If
         If Sec5Night <> "" Then
             Try
-                Sec5NiftTest = CDate(Sec5Night)
+                Sec5NightTest = CDate(Sec5Night)
             Catch
                 MessageBox.Show("Check that the Sector 5 Night" & vbCrLf & "time is in the hh:mm format.", "RosterLog - Incorrect Input")
                 GoTo NoDuty
@@ -3184,7 +3184,7 @@ Partial Public Class FlightReport
         End If
         If Sec6Night <> "" Then
             Try
-                Sec6NiftTest = CDate(Sec6Night)
+                Sec6NightTest = CDate(Sec6Night)
             Catch
                 MessageBox.Show("Check that the Sector 6 Night" & vbCrLf & "time is in the hh:mm format.", "RosterLog - Incorrect Input")
                 GoTo NoDuty
@@ -3256,7 +3256,7 @@ Partial Public Class FlightReport
         DisplayFlightReport()
 
         Dim ReportTimeText As String
-        Dim ResStringB As String
+        Dim DayFileName As String
         Dim outFile19 As System.IO.StreamWriter
         Dim outFilePrev As System.IO.StreamWriter
         Blah = ""
@@ -3272,8 +3272,8 @@ Partial Public Class FlightReport
         If DenySave = 0 Then
             If SaveMarker = "1" Then
 
-                ResStringB = Format(CDate(RptDate.Text), "yy MM dd")
-                outFile19 = New System.IO.StreamWriter("My Documents\RosterLog\LogBook\" & ResStringB & ".rld")
+                DayFileName = Format(CDate(RptDate.Text), "yy MM dd")
+                outFile19 = New System.IO.StreamWriter("My Documents\RosterLog\LogBook\" & DayFileName & ".rld")
                 ' The field order here is the record layout that this function reads back. Field 3
                 ' is RptTime, which holds either an "hh:mm" report time or a duty word. Fields
                 ' 4–15 alternate flight number and duty, and fields 16–27 alternate departure and
@@ -3313,7 +3313,7 @@ Partial Public Class FlightReport
                 Else
                     PrevDuties.Text = PrevDuties.Text & vbCrLf & Format(Now, "ddMMMyy") & " - " & Sec1FltNo & " " & Sec2FltNo & " " & Sec3FltNo & " " & Sec4FltNo & " " & Sec5FltNo & " " & Sec6FltNo
                 End If
-                outFilePrev = New System.IO.StreamWriter("My Documents\RosterLog\LogBook\" & ResStringB & " Prev.rld")
+                outFilePrev = New System.IO.StreamWriter("My Documents\RosterLog\LogBook\" & DayFileName & " Prev.rld")
                 ' The whole history is written as one quoted field followed by a comma. That is
                 ' the only shape the reader for the " Prev.rld" file accepts.
                 outFilePrev.WriteLine("""" & PrevDuties.Text & """,")

@@ -126,11 +126,9 @@ Partial Public Class FlightReport
         Dim FlyToday2 As Single = Hour(FlyToday1) + Minute(FlyToday1) / 60
 
         Dim DayCounter As Integer = 1
-        Dim StringCounter As Integer
-        Dim Spl1 As String
 
         Do
-            Dim STLNumTotDay As Integer = 1
+            Dim FieldNo As Integer = 1
             Dim TempDate As Date = RptDate.Text
             ' Day files are named from the report date minus DayCounter days, using the pattern
             ' "yy MM dd" and the .rld extension.
@@ -139,7 +137,7 @@ Partial Public Class FlightReport
             ' sum.
             If FileExists = True Then
                 Try
-                    Dim FXptDate1 As StreamReader = New StreamReader("My Documents\RosterLog\Logbook\" & Format(TempDate.AddDays(DayCounter * -1), "yy MM dd") & ".rld")
+                    Dim DayFile As StreamReader = New StreamReader("My Documents\RosterLog\Logbook\" & Format(TempDate.AddDays(DayCounter * -1), "yy MM dd") & ".rld")
                     ' Clearing slots 1 to 4 stops a short or broken file from reusing the previous
                     ' day's fields. Cleared slots hold Nothing, which VB's = treats as equal to
                     ' "", so the empty checks below fall back to 00:00.
@@ -150,29 +148,29 @@ Partial Public Class FlightReport
                         ' Reads the first two comma-ended fields of the file. Character 34 is the
                         ' double quote, dropped wherever it appears, and 44 is the comma that ends
                         ' each field.
-                        Do Until STLNumTotDay = 3
-                            If FXptDate1.Peek = 34 Then
-                                OneInteg = FXptDate1.Read
+                        Do Until FieldNo = 3
+                            If DayFile.Peek = 34 Then
+                                OneInteg = DayFile.Read
                             End If
-                            If FXptDate1.Peek = 34 Then
-                                OneInteg = FXptDate1.Read
+                            If DayFile.Peek = 34 Then
+                                OneInteg = DayFile.Read
                             End If
-                            Do Until FXptDate1.Peek = 44
-                                OneInteg = FXptDate1.Read
+                            Do Until DayFile.Peek = 44
+                                OneInteg = DayFile.Read
                                 String1 = String1 & Chr(OneInteg)
-                                If FXptDate1.Peek = 34 Then
-                                    OneInteg = FXptDate1.Read
+                                If DayFile.Peek = 34 Then
+                                    OneInteg = DayFile.Read
                                 End If
                             Loop
-                            OneInteg = FXptDate1.Read
-                            Stringy(STLNumTotDay) = String1
+                            OneInteg = DayFile.Read
+                            Stringy(FieldNo) = String1
                             String1 = ""
-                            STLNumTotDay = STLNumTotDay + 1
+                            FieldNo = FieldNo + 1
                         Loop
                     Catch e As Exception
                         String1 = ""
                     End Try
-                    FXptDate1.Close()
+                    DayFile.Close()
 
                     Duty2day = Stringy(1)
                     Fly2day = Stringy(2)
