@@ -386,10 +386,10 @@ Partial Public Class FlightReport
 
         Dim rdrAllow As System.IO.StreamReader
         Dim I As Integer = 1
-        Dim SelectLayOAirport As Integer
-        Dim AllowTime As Date
-        Dim RTime As Date
-        Dim Demo1 As Integer
+        Dim LayOverClass As Integer
+        Dim OnDutyTime As Date
+        Dim OffDutyTime As Date
+        Dim AllowHours As Integer
 
         'Try to read in allowance rate file
         Try
@@ -509,25 +509,25 @@ Partial Public Class FlightReport
 
         ' The allowance always covers the whole report day, from 00:00 to 23:59, whatever the
         ' actual duty times are.
-        AllowTime = New Date(Year(CDate(RptDate.Text)), Month(CDate(RptDate.Text)), Day(CDate(RptDate.Text)), 0, 0, 0)
-        RTime = New Date(Year(CDate(RptDate.Text)), Month(CDate(RptDate.Text)), Day(CDate(RptDate.Text)), 23, 59, 0)
+        OnDutyTime = New Date(Year(CDate(RptDate.Text)), Month(CDate(RptDate.Text)), Day(CDate(RptDate.Text)), 0, 0, 0)
+        OffDutyTime = New Date(Year(CDate(RptDate.Text)), Month(CDate(RptDate.Text)), Day(CDate(RptDate.Text)), 23, 59, 0)
 
         'OnDuty
-        OnDutyDate1.Text = Format(AllowTime, "dd/MM/yy")
-        OnDutyTime1.Text = Format(AllowTime, "t")
+        OnDutyDate1.Text = Format(OnDutyTime, "dd/MM/yy")
+        OnDutyTime1.Text = Format(OnDutyTime, "t")
         'OffDuty
-        OffDutyDate1.Text = Format(RTime, "dd/MM/yy")
-        OffDutyTime1.Text = Format(RTime, "t")
+        OffDutyDate1.Text = Format(OffDutyTime, "dd/MM/yy")
+        OffDutyTime1.Text = Format(OffDutyTime, "t")
         'Number of hours
-        Demo1 = 24
+        AllowHours = 24
         ' Hours are fixed at 24, so Value1 is a full day's rate times 24.
-        NoHours1.Text = Format(Demo1, "0")
+        NoHours1.Text = Format(AllowHours, "0")
 
         'Now we need to work out which layover airport in use
         If LayOverHere = "" Then
             ' With no layover airport the domestic rate (0) is used after the message.
             MessageBox.Show("Layover Airport not found.  Error Code 6586", "RosterLog - Error")
-            SelectLayOAirport = 0
+            LayOverClass = 0
         Else
 
             'read in airport details from file
@@ -572,13 +572,13 @@ Partial Public Class FlightReport
 
             ' 0 selects the domestic rate, 1 the international rate and 2 the LH rate. Any other
             ' value shows the error below and leaves the rate and value fields unfilled.
-            SelectLayOAirport = CInt(Stringy(1))
+            LayOverClass = CInt(Stringy(1))
         End If
 
         'Now look up which rate to use
 
         Dim AllowRate As String = ""
-        Select Case SelectLayOAirport
+        Select Case LayOverClass
             'Domestic =0, International =1 LH = 2
             Case 0
                 AllowRate = MiAllowDom
@@ -595,9 +595,9 @@ Partial Public Class FlightReport
         RateValue1.Text = Format(CDbl(AllowRate) * 1, "£0.00")
         ' A rate of 1.50 gives £36.00, split into £24.48 non-taxable (68%) and £11.52 taxable
         ' (32%).
-        Value1.Text = Format(CDbl(AllowRate) * Demo1, "£0.00")
-        NonTax681.Text = Format(0.68 * (CDbl(AllowRate) * Demo1), "£0.00")
-        Taxable321.Text = Format(0.32 * (CDbl(AllowRate) * Demo1), "£0.00")
+        Value1.Text = Format(CDbl(AllowRate) * AllowHours, "£0.00")
+        NonTax681.Text = Format(0.68 * (CDbl(AllowRate) * AllowHours), "£0.00")
+        Taxable321.Text = Format(0.32 * (CDbl(AllowRate) * AllowHours), "£0.00")
 
         ' OnDutyDate1 was filled above, so these controls are shown whenever the calculation gets
         ' this far. GoBlank hides them again.
