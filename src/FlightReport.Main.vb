@@ -1,9 +1,6 @@
 Partial Public Class FlightReport
     Inherits System.Windows.Forms.Form
 
-	''' <summary>
-	''' Application.Run shows the form and does not return until the form closes.
-	''' </summary>
 	Public Shared Sub Main()
         System.Windows.Forms.Application.Run(New FlightReport())
     End Sub 'Main
@@ -16,8 +13,6 @@ Partial Public Class FlightReport
 	Public Sub New()
         MyBase.New()
 
-        ' A Visual Basic array bound is the upper index, so this holds 11 slots (0 to 10), each
-        ' starting as Nothing.
         Vol = New String(10) {}
         ' StandbyDuty starts as Nothing while PlannedDuty starts as "", so checks for a blank
         ' value must handle both.
@@ -27,7 +22,6 @@ Partial Public Class FlightReport
         TabHistory = "0"
         DenySave = 0
         PlannedDuty = ""
-        ' The bound 170 gives 171 slots, indexed 0 to 170, all starting as Nothing.
         Stringy = New String(170) {}
         ' These fields cover seven weekdays, a departure and a destination each, in ten numbered
         ' sets: 7 × 2 × 10 = 140 fields, all starting as "" rather than Nothing. A new set must be
@@ -180,9 +174,6 @@ Partial Public Class FlightReport
     End Sub 'New
     #Region " Windows Form Designer generated code "
 
-    ''' <summary>
-    ''' Disposal is left entirely to the base form.
-    ''' </summary>
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
 		MyBase.Dispose(disposing)
 	End Sub 'Dispose

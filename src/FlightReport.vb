@@ -1,12 +1,6 @@
 Partial Public Class FlightReport
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' WithEvents lets handlers bind through Handles clauses. If another control is assigned to one
-    ''' of these fields, those handlers move from the old instance to the new one. Friend lets any
-    ''' code in the assembly reach these controls, but they must still be touched only on the thread
-    ''' that created the form.
-    ''' </summary>
     Friend WithEvents BackDaybtn As System.Windows.Forms.Button
     Friend WithEvents ForwardDaybtn As System.Windows.Forms.Button
     Friend WithEvents ForwardWeekbtn As System.Windows.Forms.Button
@@ -86,11 +80,6 @@ Partial Public Class FlightReport
     Friend WithEvents PrevDuties As System.Windows.Forms.TextBox
     Friend WithEvents ForwardMonthbtn As System.Windows.Forms.Button
 
-    ''' <summary>
-    ''' Dim at class level makes these fields Private to the form. Until they are assigned, Strings
-    ''' hold Nothing, Dates hold Date.MinValue and Integers hold 0. Calling a member on an
-    ''' unassigned String throws NullReferenceException.
-    ''' </summary>
     Dim Duty2day As String
     Dim Fly2day As String
     Dim Dep As String
@@ -112,12 +101,6 @@ Partial Public Class FlightReport
     Dim MiAllowInt As String
     Dim MiAllowLH As String
     Dim Path As String
-    ''' <summary>
-    ''' One As clause types every name in its list in VB.NET, so DomAllow and IntAllow are both
-    ''' String. The first allowance slot has no digit suffix and the rest run 2 to 6, six slots in
-    ''' all. LHAllow and StartAllow follow the same pattern, so code that walks the slots must use
-    ''' the unsuffixed name for slot 1.
-    ''' </summary>
     Dim DomAllow, IntAllow As String
     Dim DomAllow2, IntAllow2 As String
     Dim DomAllow3, IntAllow3 As String
@@ -135,10 +118,6 @@ Partial Public Class FlightReport
     Dim StartAllow4 As Date
     Dim StartAllow5 As Date
     Dim StartAllow6 As Date
-    ''' <summary>
-    ''' All three names in this list are String, because the single As clause applies to each of
-    ''' them.
-    ''' </summary>
     Dim Blah, FourCode, AprtName As String
     Dim BlahDate As Date
     Dim ATISDep As String
@@ -157,26 +136,14 @@ Partial Public Class FlightReport
     Dim RW2Length As String
     Dim RW3 As String
     Dim RW3Length As String
-    ''' <summary>
-    ''' Every Volmet field in these two lines is String. There are eight in all, numbered 1 to 8.
-    ''' </summary>
     Dim Volmet1, Volmet2, Volmet3, Volmet4 As String
     Dim Volmet5, Volmet6, Volmet7, Volmet8 As String
     Dim AirportNotes, Vol1, Vol2, Vol3, Vol4, Vol5, Vol6 As String
-    ''' <summary>
-    ''' This array is declared without bounds, so it is Nothing until it is assigned or ReDim'd, and
-    ''' indexing it earlier throws NullReferenceException. The six Vol and eight Volmet Strings are
-    ''' separate fields and do not share its storage.
-    ''' </summary>
     Dim Vol() As String
     Dim DaysDuty As String
     Dim LongLocalReport As String
     Dim LongLocalOffDuty As String
     Dim SaveMarker As String
-    ''' <summary>
-    ''' Company is an Integer and CompanyCode is a String, so the two are not interchangeable
-    ''' without a conversion.
-    ''' </summary>
     Dim Company As Integer
     Dim CompanyCode As String
     Dim GMTReport As Date
@@ -188,9 +155,6 @@ Partial Public Class FlightReport
     Dim BlockWindowDate As String
     Dim BlockWindowTime As String
 
-    ''' <summary>
-    ''' The marker fields are Strings, not Booleans, so any test on them compares text values.
-    ''' </summary>
     Dim Duty28Marker As String
     Dim Duty14Marker As String
     Dim Duty7Marker As String
@@ -198,10 +162,6 @@ Partial Public Class FlightReport
     Dim FDPMarker As String
     Dim RestMarker As String
     Dim CDPMarker As String
-    ''' <summary>
-    ''' MaxFDP and StandbyDuty are Dates. The on-screen figures such as MFDP and AFDP are labels
-    ''' holding text, so showing these values needs formatting and reading them back needs parsing.
-    ''' </summary>
     Dim MaxFDP As Date
     Dim StandbyDuty As Date
 
@@ -215,11 +175,6 @@ Partial Public Class FlightReport
     Dim FullName As String
     Dim SecondLocalReport As Date
 
-    ''' <summary>
-    ''' MinTR and MaxTR are text, while MinTRDec and MaxTRDec are Doubles. The per-type pairs for
-    ''' 319, 320, 321, 330 and 737 are text as well, so they must be converted before they can be
-    ''' compared with the Double pair.
-    ''' </summary>
     Dim MinTR As String
     Dim MaxTR As String
     Dim MinTRDec As Double
@@ -429,9 +384,6 @@ Partial Public Class FlightReport
 
     Dim SectorB4 As String
     Dim TabHistory As String
-    ''' <summary>
-    ''' DenySave, OneInteg and BlankDay are Integers that read 0 until something sets them.
-    ''' </summary>
     Dim DenySave As Integer
     Dim NewLongReport As Date
     Dim SchOffDutyTime As Date
@@ -439,10 +391,6 @@ Partial Public Class FlightReport
     Dim AirportVersion As String
     Dim TimetableVersion As String
     Dim OneInteg As Integer
-    ''' <summary>
-    ''' Stringy is also declared without bounds and is Nothing until assigned, so reading its length
-    ''' or an element before that throws NullReferenceException.
-    ''' </summary>
     Dim Stringy() As String
     Dim String1 As String
     Dim String2 As String
