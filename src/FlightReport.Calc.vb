@@ -234,17 +234,17 @@ Partial Public Class FlightReport
             ChangeOffD.Text = ""
             StbyMCall.Text = ""
             ' Flags are stored as "FALSE" text, written between # in the record.
-            Autoland1 = UCase(CStr(False))
-            Autoland2 = UCase(CStr(False))
-            Autoland3 = UCase(CStr(False))
-            Autoland4 = UCase(CStr(False))
-            Autoland5 = UCase(CStr(False))
-            Autoland6 = UCase(CStr(False))
-            Split1 = UCase(CStr(False))
-            Split2 = UCase(CStr(False))
-            Split3 = UCase(CStr(False))
-            Split4 = UCase(CStr(False))
-            Split5 = UCase(CStr(False))
+            Autoland1 = "FALSE"
+            Autoland2 = "FALSE"
+            Autoland3 = "FALSE"
+            Autoland4 = "FALSE"
+            Autoland5 = "FALSE"
+            Autoland6 = "FALSE"
+            Split1 = "FALSE"
+            Split2 = "FALSE"
+            Split3 = "FALSE"
+            Split4 = "FALSE"
+            Split5 = "FALSE"
             Sec1Night = ""
             Sec2Night = ""
             Sec3Night = ""
@@ -747,7 +747,7 @@ Partial Public Class FlightReport
 
             ' Older airport files have no field 32. Treating it as empty means "False", so CBool
             ' below succeeds and the default is StbyBase = False.
-            If (Stringy(32) = "") Or (Stringy(32) = "False") Then Stringy(32) = CStr(False)
+            If (Stringy(32) = "") Or (Stringy(32) = "False") Then Stringy(32) = "False"
 
             Dim LHLat As Integer
             Dim LHBST As DateTime

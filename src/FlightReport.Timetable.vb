@@ -530,7 +530,6 @@ Partial Public Class FlightReport
             Else
                 DayOffset = 0
             End If
-            Dim Duration As Date
             Dim Minutes As Long
             Dim ArrTime As Date
             ' Only the hour and minute of STD and STA are used; their date parts and seconds are
@@ -541,8 +540,7 @@ Partial Public Class FlightReport
             ' For example, STD 22:30 and STA 01:15 give a day offset of 1 and 165 minutes, which
             ' becomes a Date of 1 January in year 1 at 02:45. Because the offset is at most one day,
             ' the duration always stays below 24 hours.
-            Duration = New Date(Minutes * TimeSpan.TicksPerMinute)
-            FlightTime = Duration
+            FlightTime = New Date(Minutes * TimeSpan.TicksPerMinute)
         Else
             FlightTime = Nothing
         End If

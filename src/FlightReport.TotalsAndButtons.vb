@@ -238,7 +238,6 @@ Partial Public Class FlightReport
     ''' </summary>
     Public Function GetSplit(ByVal SplitStart As Date, ByVal SplitEnd As Date) As Date
 
-        Dim result As New Date
         Dim StandBy As New Date
         Dim MinsDiff As Long
         Dim Rest As Long
@@ -260,9 +259,7 @@ Partial Public Class FlightReport
         ' constructor rejects.
         StandBy = New Date(Rest * TimeSpan.TicksPerMinute)
 
-        result = StandBy
-
-        Return result
+        Return StandBy
 
     End Function
 
