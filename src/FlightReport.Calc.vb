@@ -643,61 +643,47 @@ Partial Public Class FlightReport
             End If
 
             'determine the first working sector
-            Dim LHSectorSplit As Integer
             Dim LHSectorDeparture As String
             Dim LHSectorType As String
             Dim LHSectorDeptime As String
-            Dim SecondFltNo As String
             Dim SecondType As String
             Dim SecondDepTime As String
             ' The first working sector is the first that is neither empty nor "Private". The
             ' "second" values come from the sector after it; if it is sector 6, from itself.
             If Sec1FltNo <> "Private" And Sec1FltNo <> "" Then
-                LHSectorSplit = 1
                 LHSectorDeparture = Sec1Dep
                 LHSectorType = Sec1Dty
                 LHSectorDeptime = Sec1STD
-                SecondFltNo = Sec2FltNo
                 SecondType = Sec2Dty
                 SecondDepTime = Sec2STD
             ElseIf Sec2FltNo <> "Private" And Sec2FltNo <> "" Then
-                LHSectorSplit = 2
                 LHSectorDeparture = Sec2Dep
                 LHSectorType = Sec2Dty
                 LHSectorDeptime = Sec2STD
-                SecondFltNo = Sec3FltNo
                 SecondType = Sec3Dty
                 SecondDepTime = Sec3STD
             ElseIf Sec3FltNo <> "Private" And Sec3FltNo <> "" Then
-                LHSectorSplit = 3
                 LHSectorDeparture = Sec3Dep
                 LHSectorType = Sec3Dty
                 LHSectorDeptime = Sec3STD
-                SecondFltNo = Sec4FltNo
                 SecondType = Sec4Dty
                 SecondDepTime = Sec4STD
             ElseIf Sec4FltNo <> "Private" And Sec4FltNo <> "" Then
-                LHSectorSplit = 4
                 LHSectorDeparture = Sec4Dep
                 LHSectorType = Sec4Dty
                 LHSectorDeptime = Sec4STD
-                SecondFltNo = Sec5FltNo
                 SecondType = Sec5Dty
                 SecondDepTime = Sec5STD
             ElseIf Sec5FltNo <> "Private" And Sec5FltNo <> "" Then
-                LHSectorSplit = 5
                 LHSectorDeparture = Sec5Dep
                 LHSectorType = Sec5Dty
                 LHSectorDeptime = Sec5STD
-                SecondFltNo = Sec6FltNo
                 SecondType = Sec6Dty
                 SecondDepTime = Sec6STD
             ElseIf Sec6FltNo <> "Private" And Sec6FltNo <> "" Then
-                LHSectorSplit = 6
                 LHSectorDeparture = Sec6Dep
                 LHSectorType = Sec6Dty
                 LHSectorDeptime = Sec6STD
-                SecondFltNo = Sec6FltNo
                 SecondType = Sec6Dty
                 SecondDepTime = Sec6STD
             Else
@@ -1339,7 +1325,6 @@ Partial Public Class FlightReport
             Dim LocalSpan As TimeSpan
             Dim LocalReport As DateTime
             Dim LocalReportDate As DateTime
-            Dim SecondReportDate As DateTime
             Dim StbyMaxFDP As DateTime
             Dim StbyMaxFDP2 As DateTime
             Dim MostLimiting As DateTime
@@ -1392,7 +1377,6 @@ Partial Public Class FlightReport
                 End If
 
                 LocalReportDate = New DateTime(Year(CDate(RptDate.Text)), Month(CDate(RptDate.Text)), Day(CDate(RptDate.Text)), Hour(SecondLocalReport), Minute(SecondLocalReport), 0)
-                SecondReportDate = LocalReportDate
                 GetMaxFDP(SecondLocalReport, PrevDutyChk)
                 StbyMaxFDP2 = MaxFDP
 
@@ -1877,22 +1861,16 @@ Partial Public Class FlightReport
 
             ProgBar1.Value = ProgBar1.Value + 5
             'last operating sector
-            Dim NeedToCall As String
-            Dim LHDep As String
             Dim CallTime As String
             Dim DeptimeCall As String
             Dim OffTime As String
-            NeedToCall = ""
-            LHDep = ""
             CallTime = ""
             DeptimeCall = ""
 
             ' Each later operating sector overwrites the previous one, so these end up holding the
-            ' last operating, non-Private sector's arrival airport and times.
+            ' last operating, non-Private sector's arrival times.
             If Sec1Dty = "PNF" Or Sec1Dty = "PF" Or Sec1Dty = "P2" Or Sec1Dty = "P1S" Or Sec1Dty = "Observer" Then
                 If Sec1FltNo <> "Private" Then
-                    NeedToCall = Sec1Dty
-                    LHDep = Sec1Des
                     CallTime = Sec1STA
                     DeptimeCall = Sec1ATA
                 End If
@@ -1900,8 +1878,6 @@ Partial Public Class FlightReport
 
             If Sec2Dty = "PNF" Or Sec2Dty = "PF" Or Sec2Dty = "P2" Or Sec2Dty = "P1S" Or Sec2Dty = "Observer" Then
                 If Sec2FltNo <> "Private" Then
-                    NeedToCall = Sec2Dty
-                    LHDep = Sec2Des
                     CallTime = Sec2STA
                     DeptimeCall = Sec2ATA
                 End If
@@ -1909,8 +1885,6 @@ Partial Public Class FlightReport
 
             If Sec3Dty = "PNF" Or Sec3Dty = "PF" Or Sec3Dty = "P2" Or Sec3Dty = "P1S" Or Sec3Dty = "Observer" Then
                 If Sec3FltNo <> "Private" Then
-                    NeedToCall = Sec3Dty
-                    LHDep = Sec3Des
                     CallTime = Sec3STA
                     DeptimeCall = Sec3ATA
                 End If
@@ -1918,8 +1892,6 @@ Partial Public Class FlightReport
 
             If Sec4Dty = "PNF" Or Sec4Dty = "PF" Or Sec4Dty = "P2" Or Sec4Dty = "P1S" Or Sec4Dty = "Observer" Then
                 If Sec4FltNo <> "Private" Then
-                    NeedToCall = Sec4Dty
-                    LHDep = Sec4Des
                     CallTime = Sec4STA
                     DeptimeCall = Sec4ATA
                 End If
@@ -1927,8 +1899,6 @@ Partial Public Class FlightReport
 
             If Sec5Dty = "PNF" Or Sec5Dty = "PF" Or Sec5Dty = "P2" Or Sec5Dty = "P1S" Or Sec5Dty = "Observer" Then
                 If Sec5FltNo <> "Private" Then
-                    NeedToCall = Sec5Dty
-                    LHDep = Sec5Des
                     CallTime = Sec5STA
                     DeptimeCall = Sec5ATA
                 End If
@@ -1936,8 +1906,6 @@ Partial Public Class FlightReport
 
             If Sec6Dty = "PNF" Or Sec6Dty = "PF" Or Sec6Dty = "P2" Or Sec6Dty = "P1S" Or Sec6Dty = "Observer" Then
                 If Sec6FltNo <> "Private" Then
-                    NeedToCall = Sec6Dty
-                    LHDep = Sec6Des
                     CallTime = Sec6STA
                     DeptimeCall = Sec6ATA
                 End If
@@ -1971,8 +1939,6 @@ Partial Public Class FlightReport
             Dim FDPMargin As Long
             Dim RedWarning As Integer
             Dim LimTimeTest As Integer
-            Dim OrangeMarker As Integer
-            Dim WarningMarker As Integer
 
             LastArrival = New DateTime(Year(CDate(RptDate.Text).AddDays(AddADay)), Month(CDate(RptDate.Text).AddDays(AddADay)), Day(CDate(RptDate.Text).AddDays(AddADay)), Hour(CDate(OffTime)), Minute(CDate(OffTime)), 0)
             ' The report went back past midnight during the lead-time subtraction, so the duty
@@ -2000,8 +1966,6 @@ Partial Public Class FlightReport
             FDPMargin = DateDiff(DateInterval.Minute, ActualFDP, MaxFDP)
             RedWarning = 0
             LimTimeTest = 0
-            OrangeMarker = 0
-            WarningMarker = 0
             If FDPMargin < 0 Then
                 FDPMarker = "Red"
                 AFDP.ForeColor = Color.Red
@@ -2294,7 +2258,6 @@ Partial Public Class FlightReport
                 Dim OnDutyStart As DateTime
                 Dim MidnightStart As DateTime
                 Dim OffDutyEnd As DateTime
-                Dim EndOfOffDay As DateTime
                 Dim EndOfReportDay As DateTime
                 Dim Mins1 As Long
                 Dim Hours1 As Long
@@ -2421,7 +2384,6 @@ Partial Public Class FlightReport
                 End If
                 OnDutyDate1.Text = Format(OnDutyStart, "dd/MM/yy")
                 OnDutyTime1.Text = Format(OnDutyStart, "t")
-                EndOfOffDay = New DateTime(Year(OffDutyGMT), Month(OffDutyGMT), Day(OffDutyGMT), 23, 59, 0)
                 EndOfReportDay = New DateTime(Year(NewReport), Month(NewReport), Day(NewReport), 23, 59, 0)
                 ' Starting away, ending away, and with a region change, the day splits. The first
                 ' line runs from midnight to the report, and the second runs from the report to
@@ -2696,11 +2658,9 @@ Partial Public Class FlightReport
 
             'end of duty days
             Dim NextDayReport As String
-            Dim DaysOffCount As Integer
             Dim ScanDays As Integer
             Dim Daysoffchk As Integer
             NextDayReport = ""
-            DaysOffCount = 0
             ScanDays = 1
             ' Scans up to 27 days after the report date for the next day with a report. A missing
             ' or unreadable file counts as "Off". The scan stops at the first day whose field 3 is
@@ -2856,7 +2816,6 @@ Partial Public Class FlightReport
                         LimTimeTest = 1
                         OtherDetailsWarn.Visible = True
                         OtherDetailsWarn.BackColor = Color.Red
-                        WarningMarker = 1
                     End If
                 End If
 
@@ -2903,7 +2862,6 @@ Partial Public Class FlightReport
                     LimTimeTest = 1
                     OtherDetailsWarn.Visible = True
                     OtherDetailsWarn.BackColor = Color.Red
-                    WarningMarker = 1
                 End If
 
                 ' Actual free time is worked out only when an actual arrival has been entered.
@@ -3023,7 +2981,6 @@ Partial Public Class FlightReport
                         LimTimeTest = 1
                         OtherDetailsWarn.Visible = True
                         OtherDetailsWarn.BackColor = Color.Red
-                        WarningMarker = 1
                     End If
 
                     ' off duty after midnight part to notes

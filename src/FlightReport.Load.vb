@@ -412,7 +412,6 @@ Partial Public Class FlightReport
         Fly28Winter = Stringy(43)
         Fly28Summer = Stringy(44)
         Fly28Legal = Stringy(45)
-        Dim Comp1 As String = ""
         Select Case MiFleet
             Case "0"
                 Company = 0
