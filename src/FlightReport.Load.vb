@@ -440,20 +440,20 @@ Partial Public Class FlightReport
 
         SType.Items.Clear()
         Dim InfileStream As System.IO.StreamReader
-        Dim SBase As String
+        Dim AircraftType As String
         Try
             InfileStream = File.OpenText("My Documents\RosterLog\Aircraft\Aircraft.rla")
         Catch ex As Exception
             MessageBox.Show("A problem was encountered finding Aircraft.rla.", "Pocket RosterLog File Error")
             Return
         End Try
-        SBase = InfileStream.ReadLine()
+        AircraftType = InfileStream.ReadLine()
         ' ReadLine returns Nothing at end of file, and Nothing equals "" in a VB string compare.
         ' The loop therefore stops at end of file or at the first blank line, and later lines are
         ' ignored.
-        Do Until SBase = ""
-            SType.Items.Add(SBase)
-            SBase = InfileStream.ReadLine()
+        Do Until AircraftType = ""
+            SType.Items.Add(AircraftType)
+            AircraftType = InfileStream.ReadLine()
         Loop
         InfileStream.Close()
         ' Adds a blank entry at the end of the type list.

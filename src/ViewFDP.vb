@@ -486,13 +486,12 @@ Public Class ViewFDP
     End Function
 
     Private Sub ViewFDP_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim tzone As TimeZone = System.TimeZone.CurrentTimeZone
-        Dim datetosend As Date = Now
-        Dim convertedUniversalTime As Date = tzone.ToLocalTime(datetosend)
+        Dim CurrentZone As TimeZone = System.TimeZone.CurrentTimeZone
+        Dim LocalNow As Date = CurrentZone.ToLocalTime(Now)
 
         ' GMTBST, the starting GMT > Local, is fixed once, when the form loads. It comes from
         ' whether the device's zone is in daylight saving at that moment, not on the report date.
-        If tzone.IsDaylightSavingTime(convertedUniversalTime) = False Then
+        If CurrentZone.IsDaylightSavingTime(LocalNow) = False Then
             GMTBST = 0
         Else
             GMTBST = 1
