@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.IO.IsolatedStorage
 
 Partial Public Class FlightReport
     Inherits System.Windows.Forms.Form
