@@ -31,7 +31,6 @@ Public Class ViewRoster
         Do Until Panel1.Controls.Count = 0
             Panel1.Controls(0).Dispose()
         Loop
-        Panel1.Controls.Clear()
         ' If GetRoster throws, BigStartDate is not moved, so the next press steps from the same
         ' week.
         GetRoster(BigStartDate.AddDays(7))
@@ -42,7 +41,6 @@ Public Class ViewRoster
         Do Until Panel1.Controls.Count = 0
             Panel1.Controls(0).Dispose()
         Loop
-        Panel1.Controls.Clear()
         GetRoster(BigStartDate.AddDays(-7))
         BigStartDate = BigStartDate.AddDays(-7)
     End Sub
@@ -291,9 +289,9 @@ Public Class ViewRoster
             LocalDate = CurrentZone.ToLocalTime(StartDate2)
             If Not (CurrentZone.IsDaylightSavingTime(LocalDate)) Then DSTSupport = 0 Else DSTSupport = 1
 
-            ' These codes, and any other text that is not a time, carry no clock time and must be
-            ' caught here, as CDate on them below would fail.
-            If Not IsDate(StartDuty) Or (StartDuty = "Off") Or (StartDuty = "Leave") Or (StartDuty = "Sick") Or (StartDuty = "CDR") Or (StartDuty = "History") Or (StartDuty = "Reserve") Or (StartDuty = "LO") Or (StartDuty = "DFOD") Or (StartDuty = "DODR") Or (StartDuty = "Previous") Then
+            ' Day words such as Off, LO or Previous, and any other text that is not a time, carry no
+            ' clock time and must be caught here, as CDate on them below would fail.
+            If Not IsDate(StartDuty) Then
                 Select Case StartDuty
                     Case "LO"
                         DutyText = "00:00  Lay Over"
